@@ -1,6 +1,5 @@
 Namespace PATH
 Partial Module ModFunction
-    Public Sales As String
     ''' <summary>
     ''' Works per batch (rate, quantity and value), then per product totals, then the Opening and
     ''' Closing Stock group rows. Any error stops the run at that point and is shown in a message

@@ -5,7 +5,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Windows.Forms
 
 Namespace PATH
-Module ModFunction
+Partial Module ModFunction
 
     Public AcSummaryWhere, ProductId, BatchId, CurrQty, AccountNo As String
     Public Cr, Dr, DuesCr, DuesDr, CashCr, CashDr, Disc, Interest, ChequeReturnCr, ChequeReturnDr, CN, DN As String

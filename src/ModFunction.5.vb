@@ -255,7 +255,7 @@ Partial Module ModFunction
                 ' The column value is compared as text, so it must read exactly "True" to hide the
                 ' VAT menu.
                 If GST = "True" Then
-                    MDIForm2.mnuVATMaster.Visible = False
+                    MDIForm.mnuVATMaster.Visible = False
 
                 End If
                 dadIenter.Dispose()

@@ -206,6 +206,8 @@ Partial Module ModFunction
     Public dbSqlCommand As OleDbCommand
     Public dbSqlAdapter As OleDbDataAdapter
     Public MdiShow As Boolean = False
+    Public RoomNoForBooking, RoomRequest As String
+    Public GeneralOpen As Boolean
     Public LastBackup As Date
     Public Minute, kount As Integer
     Public Kount1 As Integer

@@ -176,7 +176,7 @@ Partial Public Class frmRetailSale
     Private Sub ClearText()
         ' In fast-track mode the salesman and product lines are kept from the previous entry, so
         ' repeat sales need only the account and payment.
-        If My.Forms.MDIForm2.chkFastTrack.Checked = False Then
+        If My.Forms.MDIForm.chkFastTrack.Checked = False Then
             cboSalesMan.Text = ""
             cboProduct1.Text = ""
             cboBatch1.Text = ""
@@ -224,9 +224,9 @@ Partial Public Class frmRetailSale
         ' ClearText blanks txtEntryNo, so AutoCode must run after it or its result would be wiped.
         ClearText()
         AutoCode()
-        dtpDated.Value = My.Forms.MDIForm2.dtpToday.Text
+        dtpDated.Value = My.Forms.MDIForm.dtpToday.Text
         lblMsg.Text = ""
-        If (My.Forms.MDIForm2.chkFastTrack.Checked) Then
+        If (My.Forms.MDIForm.chkFastTrack.Checked) Then
             cboAccountName.Focus()
         Else
             cboSalesMan.Focus()
@@ -412,7 +412,7 @@ Partial Public Class frmRetailSale
     Private Sub txtReturnQty1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtReturnQty1.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' In fast-track mode, with no second product, Enter jumps straight to payment.
-            If (My.Forms.MDIForm2.chkFastTrack.Checked) Then
+            If (My.Forms.MDIForm.chkFastTrack.Checked) Then
                 If cboProduct2.Text = "" Then
                     txtPayment.Focus()
                 Else
@@ -444,7 +444,7 @@ Partial Public Class frmRetailSale
         End If
 
         If e.KeyCode = Keys.Enter Then
-            If (My.Forms.MDIForm2.chkFastTrack.Checked) Then
+            If (My.Forms.MDIForm.chkFastTrack.Checked) Then
                 ' In fast-track mode Enter saves and then starts the next entry at once.
                 CmdSave_Click(Me, e)
                 CmdNew_Click(Me, e)
@@ -471,7 +471,7 @@ Partial Public Class frmRetailSale
     End Sub
 
     Private Sub cmdTransfer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTransfer.Click
-        My.Forms.frmRetailSaleTransfer.MdiParent = My.Forms.MDIForm2
+        My.Forms.frmRetailSaleTransfer.MdiParent = My.Forms.MDIForm
         My.Forms.frmRetailSaleTransfer.Show()
     End Sub
 
@@ -480,7 +480,7 @@ Partial Public Class frmRetailSale
     End Sub
     Private Sub cboAccountName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboAccountName.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If (My.Forms.MDIForm2.chkFastTrack.Checked) Then
+            If (My.Forms.MDIForm.chkFastTrack.Checked) Then
                 txtQty1.Focus()
             Else
                 cboProduct1.Focus()

@@ -100,7 +100,7 @@ Partial Public Class frmRetailSale
     End Sub
 
     Private Sub cmdReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReports.Click
-        frmRetailSaleReport.MdiParent = MDIForm2
+        frmRetailSaleReport.MdiParent = MDIForm
         frmRetailSaleReport.Show()
     End Sub
     ''' <summary>

@@ -1,6 +1,11 @@
 Namespace PATH
 Partial Public Class frmRetailSale
     Inherits System.Windows.Forms.Form
+    Dim rowcounter As Integer
+    Dim var As String
+    Dim nonNumberEntered As Boolean = False
+    Dim BatchId1, BatchId2, BatchId3, BatchId4, BatchId5 As String
+    Dim BalanceJar, BalanceAmt As Double
 
     Friend WithEvents txtReturnQty3 As System.Windows.Forms.TextBox
     Friend WithEvents txtQty3 As System.Windows.Forms.TextBox

@@ -1,0 +1,4 @@
+Namespace PATH
+Public Class frmReport
+End Class
+End Namespace
