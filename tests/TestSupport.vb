@@ -18,6 +18,16 @@ Namespace PATH.Tests
         Public Answer As DialogResult = DialogResult.Yes
 
         Private host As Control
+        Private ReadOnly whenShownActions As New Dictionary(Of String, Action(Of Form))
+        Private shownFailure As Exception
+
+        ''' <summary>
+        ''' Runs the action, on the UI thread, once a form of that class is shown (e.g. inside a
+        ''' modal ShowDialog); what it throws is rethrown by the OnUi call under way.
+        ''' </summary>
+        Public Sub WhenShown(ByVal formName As String, ByVal action As Action(Of Form))
+            whenShownActions(formName) = action
+        End Sub
         Private ReadOnly started As New ManualResetEvent(False)
 
         ''' <summary>Runs the action on the UI thread and rethrows what it threw.</summary>
@@ -37,6 +47,8 @@ Namespace PATH.Tests
                                                   failure = ex
                                               End Try
                                           End Sub))
+            If failure Is Nothing Then failure = shownFailure
+            shownFailure = Nothing
             If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
         End Sub
 
@@ -52,6 +64,15 @@ Namespace PATH.Tests
 
         Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
             For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                Dim action As Action(Of Form) = Nothing
+                If box.Visible AndAlso whenShownActions.TryGetValue(box.GetType().Name, action) Then
+                    whenShownActions.Remove(box.GetType().Name)
+                    Try
+                        action(box)
+                    Catch ex As Exception
+                        shownFailure = ex
+                    End Try
+                End If
                 If box.GetType().Name <> "MessageBoxForm" OrElse Not box.Visible Then Continue For
                 Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
                 Dim buttons = CType(box.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), MessageBoxButtons)

@@ -1,7 +1,7 @@
 ' Stand-in for the Crystal Reports runtime and viewer (a renderer that can't be had here).
 ' A report keeps the DataSet it was given; the viewer shows that data, table by table, and
-' PrintReport prints it as plain text on the default printer, or into <report>.txt beside the
-' program where no printer is installed.
+' PrintReport prints it as plain text on the default printer, or into <report>.txt in the temp
+' folder where no printer is installed.
 Namespace CrystalDecisions.Shared
     Friend Class ReportStandIn
     End Class
@@ -101,7 +101,7 @@ Namespace CrystalDecisions.Windows.Forms
             If report Is Nothing Then Exit Sub
             Dim lines() As String = report.ToText().Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
             If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
-                System.IO.File.WriteAllLines(System.IO.Path.Combine(Application.StartupPath, report.GetType().Name & ".txt"), lines)
+                System.IO.File.WriteAllLines(System.IO.Path.Combine(System.IO.Path.GetTempPath(), report.GetType().Name & ".txt"), lines)
                 Exit Sub
             End If
             Dim line As Integer = 0
