@@ -28,6 +28,8 @@ Module ModConnectivity
     Public Sub StartingConnection1()
         OpenOn(conSoft, dbname)
         OpenOn(conSoftReports, "SoftReports")
+        ' conSoft1 reaches the company database too (its callers alter company tables); they open it.
+        If conSoft1.State = ConnectionState.Closed Then conSoft1.ConnectionString = JetConnection(dbname)
     End Sub
 
     Public Sub StartingActivation()
