@@ -161,7 +161,7 @@ Partial Module ModFunction
 
         ' Val gives a number, so its text form drops any leading zeros and the minus sign is
         ' stripped next.
-        Dim si As String = Val(PayAmount)
+        Dim si As String = Fix(Val(PayAmount))
         lenpayamt = Mid(si, 1, 1)
         If lenpayamt = "-" Then si = Mid(si, 2, si.Length)
         ' Six or more characters means lakhs: the last five digits go to paysubrupe1 and the rest

@@ -127,6 +127,7 @@ Partial Public Class frmRoomBooking1
     Private Sub TotalCalculation()
         ' A stay of zero days, or one that isn't a number, is billed as one day, so a same-day
         ' checkout still pays for a room day.
+        StayDays = DateDiff(DateInterval.Day, dtpArrival.Value, dtpDeparture.Value)
         If Val(StayDays) = "0" Then
             StayDays = "1"
         End If

@@ -167,7 +167,7 @@ Partial Public Class frmRoomBooking1
     Private Sub txtSearchInvNo_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyDown
         Dim keyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
         If keyCode = 13 Then
-            load("Select * from tblRoomBooking where BookingNo=#" & Replace(txtSearch.Text, "#", "") & "#")
+            load("Select * from tblRoomBooking where BookingNo=" & Val(txtSearch.Text) & "")
 
         End If
     End Sub
