@@ -32,7 +32,7 @@ Namespace System.Data.OleDb
         Friend Shared Function Translate(ByVal sql As String) As String
             Dim placeholder = -1
             sql = Regex.Replace(sql, "^\s*Delete\s+\*\s+from\b", "Delete from", RegexOptions.IgnoreCase)
-            sql = Tokens.Replace(sql, Function(token)
+            Return Tokens.Replace(sql, Function(token)
                                           Dim text = token.Value
                                           Select Case text(0)
                                               Case "'"c
@@ -50,27 +50,6 @@ Namespace System.Data.OleDb
                                                   Return If(String.Equals(text, "True", StringComparison.OrdinalIgnoreCase), "-1", "0")
                                           End Select
                                       End Function)
-            Return NameDerivedTables(sql)
-        End Function
-
-        ''' <summary>
-        ''' Jet reads "from (select ... from T ...)" with no alias as a table named T (the stock
-        ''' queries sum T.Qty over such a union); SQLite needs that name written.
-        ''' </summary>
-        Private Shared Function NameDerivedTables(ByVal sql As String) As String
-            Dim derived = Regex.Matches(sql, "\bfrom\s*(\()\s*select\s[^()]*?\sfrom\s+(\w+)", RegexOptions.IgnoreCase)
-            For Each found In derived.Cast(Of Match)().Reverse()
-                Dim depth = 0, i = found.Groups(1).Index
-                Do
-                    If sql(i) = "("c Then depth += 1
-                    If sql(i) = ")"c Then depth -= 1
-                    i += 1
-                Loop Until depth = 0 OrElse i = sql.Length
-                If Regex.IsMatch(sql.Substring(i), "^\s*($|\)|(where|group|order|having|union)\b)", RegexOptions.IgnoreCase) Then
-                    sql = sql.Insert(i, " as " & found.Groups(2).Value)
-                End If
-            Next
-            Return sql
         End Function
 
         ''' <summary>A parameter's value as stored: dates in the stored form, True as -1.</summary>
