@@ -135,9 +135,9 @@ Partial Public Class frmRoomBooking1
             If dsDetails.Tables("tblRoomBooking").Rows.Count > 0 Then
                 drRow = dsDetails.Tables("tblRoomBooking").Rows(0)
                 txtBookingNo.Text = drRow.Item("BookingNo").ToString
-                dtpDated.Text = drRow.Item("Dated").ToString
-                dtpArrival.Text = drRow.Item("Arrival").ToString
-                dtpDeparture.Text = drRow.Item("Departure").ToString
+                dtpDated.Text = String.Format("{0:" & dtpDated.CustomFormat & "}", drRow.Item("Dated"))
+                dtpArrival.Text = String.Format("{0:" & dtpArrival.CustomFormat & "}", drRow.Item("Arrival"))
+                dtpDeparture.Text = String.Format("{0:" & dtpDeparture.CustomFormat & "}", drRow.Item("Departure"))
                 txtStayHrs.Text = drRow.Item("StayHrs").ToString
                 txtGuestNo.Text = drRow.Item("GuestNo").ToString
                 txtGuestName.Text = drRow.Item("GuestName").ToString

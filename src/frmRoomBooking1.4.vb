@@ -68,7 +68,7 @@ Partial Public Class frmRoomBooking1
         cmdUpdate.Enabled = False
         cmdDelete.Enabled = False
         cmdSave.Enabled = True
-        dtpDated.Text = Today
+        dtpDated.Value = Today
         dtpNow.Value = Now
         OnlyRead(False)
         EnabledTruePanel1(True)
@@ -314,8 +314,8 @@ Partial Public Class frmRoomBooking1
     End Sub
     Private Sub cmdCheckOut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdCheckOut.Click
 
-        dtpCheckOutDate.Text = Today
-        dtpCheckOutDate.Text = Now
+        dtpCheckOutDate.Value = Today
+        dtpCheckOutDate.Value = Now
 
         getSQLResult(("Update tblRoomBooking set Status='CheckOut',CheckOutDate='" & dtpCheckOutDate.Text & "',Departure='" & dtpDeparture.Text & "' where BookingNo=" & Val(txtBookingNo.Text) & " "), False)
         getSQLResult(("Update tblRoomMaster set Status='CheckOut' where RoomNo='" & Replace(CboRoomNo.Text, "'", "''") & "' "), False)

@@ -438,6 +438,7 @@ CREATE TABLE tblGroupMaster (
   Status TEXT DEFAULT 'Open'
 );
 
+-- Regular guests, looked up by number on the room booking; no screen enters them.
 CREATE TABLE tblGuestMaster (
   GuestNo INTEGER,
   GuestName TEXT,
@@ -450,6 +451,9 @@ CREATE TABLE tblGuestMaster (
   IdType TEXT,
   IdNo TEXT
 );
+INSERT INTO tblGuestMaster (GuestNo, GuestName, Company, Address, City, Sex, Nationality, MobileNo, IdType, IdNo) VALUES
+  (1, 'Ravi Sharma', 'Sharma Textiles', '4 Park Street', 'Nagpur', 'Male', 'Indian', '9811111111', 'Aadhaar Card', 'A1234'),
+  (2, 'Meena Iyer', '', '22 Lake Road', 'Pune', 'Female', 'Indian', '9822222222', 'Passport', 'P5678');
 
 -- The day book's scratch table.
 CREATE TABLE tblLedger (
