@@ -63,8 +63,10 @@ Public Class Form1
         Dim encode As String = ascii.GetString(bytarr)
 
 
-        strQuery = "insert into Table1(Id,Name,Logo) values( '" & NewId & "','" & name & "', 'Array1' )"
-        getSQLResult(strQuery, False)
+        strQuery = "insert into Table1(Id,Name,Logo) values( '" & NewId & "','" & name & "', ? )"
+        dbSqlCommand = New OleDbCommand(strQuery, conSoft)
+        dbSqlCommand.Parameters.AddWithValue("?", bytarr)
+        dbSqlCommand.ExecuteNonQuery()
 
     End Sub
 
