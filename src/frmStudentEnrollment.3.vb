@@ -93,15 +93,15 @@ Partial Public Class frmStudentEnrollment
                 txtSlNo.Text = row("SLNO").ToString
                 txtRollNo.Text = row("RollNo").ToString
                 txtRegnNo.Text = row("RegnNo").ToString
-                dtpDated.Text = row("Dated").ToString
+                dtpDated.Text = String.Format("{0:" & dtpDated.CustomFormat & "}", row("Dated"))
                 cboTittle.Text = row("Tittle").ToString
                 txtFirst.Text = row("FirstName").ToString
                 txtMiddle.Text = row("Middle").ToString
                 txtSurname.Text = row("Surname").ToString
                 txtFather.Text = row("Father").ToString
                 txtMother.Text = row("Mother").ToString
-                dtpDOB.Text = row("DOB").ToString
-                dtpAgeOn.Text = row("AgeOn").ToString
+                dtpDOB.Text = String.Format("{0:" & dtpDOB.CustomFormat & "}", row("DOB"))
+                dtpAgeOn.Text = String.Format("{0:" & dtpAgeOn.CustomFormat & "}", row("AgeOn"))
                 txtReligion.Text = row("Religion").ToString
                 txtState.Text = row("State").ToString
                 txtNationality.Text = row("Nationality").ToString
@@ -126,7 +126,7 @@ Partial Public Class frmStudentEnrollment
                 txtISubject.Text = row("ISubject").ToString
                 txtEmail.Text = row("Email").ToString
                 txtDDNo.Text = row("DDNo").ToString
-                dtpDDDate.Text = row("DDDate").ToString
+                dtpDDDate.Text = String.Format("{0:" & dtpDDDate.CustomFormat & "}", row("DDDate"))
                 txtDDBank.Text = row("DDBank").ToString
                 txtDDCity.Text = row("DDCity").ToString
                 txtCAddress.Text = row("CAddress").ToString
