@@ -196,18 +196,21 @@ Namespace PATH.Tests
             Using picture As New System.Drawing.Bitmap(3, 2)
                 picture.Save(IO.Path.Combine(folder, "logo.jpg"), System.Drawing.Imaging.ImageFormat.Png)
             End Using
+            Dim screen As Form1 = Nothing
             OnUi(Sub()
-                     Dim screen As New Form1
+                     screen = New Form1
                      screen.Show()
                      screen.txtPath.Text = folder & "/"
                      screen.txtFileName.Text = "logo"
                      Click(screen, "Button1_Click")
+                 End Sub)
+            Assert.Equal({File.ReadAllBytes(IO.Path.Combine(folder, "logo.jpg"))}, Query(company, "select Logo from Table1 where Id = 1"))
+            OnUi(Sub()
                      screen.txtSlNo.Text = "1"
                      Click(screen, "Button2_Click")
                      Assert.Equal(3, screen.PictureBox11.Image.Width)
                      screen.Close()
                  End Sub)
-            Assert.Equal({File.ReadAllBytes(IO.Path.Combine(folder, "logo.jpg"))}, Query(company, "select Logo from Table1 where Id = 1"))
         End Sub
     End Class
 End Namespace
