@@ -34,6 +34,8 @@ Public Class frmDayBook
         LnkPaybleAmount.Text = ""
         ' Today must fall between the pickers' MinDate and MaxDate set in the designer, or setting
         ' Value throws.
+        If DtpDate1.MaxDate < Today Then DtpDate1.MaxDate = Today
+        If dtpDate2.MaxDate < Today Then dtpDate2.MaxDate = Today
         DtpDate1.Value = Today
         dtpDate2.Value = Today
     End Sub

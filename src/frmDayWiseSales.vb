@@ -81,6 +81,9 @@ Public Class frmDayWiseSales
     Private Sub frmDayWiseSales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblPayble.Text = ""
         lblProfit.Text = ""
+        If DtpDate1.MaxDate < Today Then DtpDate1.MaxDate = Today
+        If dtpDate2.MaxDate < Today Then dtpDate2.MaxDate = Today
+        If dtp1.MaxDate < Today Then dtp1.MaxDate = Today
         DtpDate1.Value = Today
         dtpDate2.Value = Today
     End Sub

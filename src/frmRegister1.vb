@@ -33,6 +33,8 @@ Public Class frmRegister1
         cboAcName.Text = ""
         ' Today must lie between the MinDate and MaxDate set on the pickers in the designer, or
         ' setting Value throws.
+        If DtpDate1.MaxDate < Today Then DtpDate1.MaxDate = Today
+        If dtpDate2.MaxDate < Today Then dtpDate2.MaxDate = Today
         DtpDate1.Value = Today
         dtpDate2.Value = Today
         cboDetailsFrom.Focus()

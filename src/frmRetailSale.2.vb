@@ -85,7 +85,7 @@ Partial Public Class frmRetailSale
             MsgBox(Err.Description)
         End Try
     End Sub
-    Private Sub loadBatchId(ByVal strsql As String)
+    Private Sub loadBatchId(ByVal strsql As String, ByVal ParamArray values() As Object)
         Try
             Dim myTable As DataTable
             Dim myRow As DataRow
@@ -93,6 +93,7 @@ Partial Public Class frmRetailSale
             Dim SDataAdapter As OleDbDataAdapter
             SDataSet.Clear()
             SDataAdapter = New OleDbDataAdapter(strsql, conSoft)
+            For Each value In values : SDataAdapter.SelectCommand.Parameters.AddWithValue("?", value) : Next
             SDataAdapter.Fill(SDataSet, "tblStockMaster")
 
             If SDataSet.Tables("tblStockMaster").Rows.Count > 0 Then

@@ -83,7 +83,7 @@ Partial Public Class frmRetailSale
             Else
                 Rate = "0.00"
             End If
-            Var1 = Val(Rate) * Val(Qty)
+            Var1 = Val(Rate) * Val(QtyP)
             Amt = Val(Amt) + Val(Var1)
         Next
         ' CDec before Format keeps the amount at two decimals, for example 1234.5 shows as
@@ -100,6 +100,7 @@ Partial Public Class frmRetailSale
     End Sub
 
     Private Sub cmdReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReports.Click
+        Calculate()
         frmRetailSaleReport.MdiParent = MDIForm
         frmRetailSaleReport.Show()
     End Sub
@@ -245,6 +246,22 @@ Partial Public Class frmRetailSale
     Private Sub cboBatch5_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboBatch5.GotFocus
         FillCombo(cboBatch5, conSoft, "Select BatchNo1 from tblStockMaster where ProductId='" & Replace(ProductId5, "'", "''") & "' order by BatchId desc ", "BatchNo1", "")
         cboBatch5.DroppedDown = True
+    End Sub
+    ''' <summary>
+    ''' The batch chosen (or shown) in a row gives that row's BatchId for Save: the batch of the
+    ''' row's product with that number, "" when there is none.
+    ''' </summary>
+    Private Sub cboBatch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboBatch1.TextChanged, cboBatch2.TextChanged, cboBatch3.TextChanged, cboBatch4.TextChanged, cboBatch5.TextChanged
+        Dim ProductIds() As String = {ProductId1, ProductId2, ProductId3, ProductId4, ProductId5}
+        Dim Row As Integer = Array.IndexOf(New ComboBox() {cboBatch1, cboBatch2, cboBatch3, cboBatch4, cboBatch5}, sender)
+        loadBatchId("Select BatchId from tblStockMaster where ProductId=? and BatchNo1=?", ProductIds(Row) & "", sender.Text)
+        Select Case Row
+            Case 0 : BatchId1 = Var1
+            Case 1 : BatchId2 = Var1
+            Case 2 : BatchId3 = Var1
+            Case 3 : BatchId4 = Var1
+            Case 4 : BatchId5 = Var1
+        End Select
     End Sub
     Private Sub cboBatch1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboBatch1.KeyDown
         If e.KeyCode = Keys.Enter Then

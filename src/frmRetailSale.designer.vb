@@ -1,4 +1,5 @@
 Namespace PATH
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmRetailSale
     Inherits System.Windows.Forms.Form
 

@@ -38,7 +38,7 @@ Partial Public Class frmRetailSale
     Friend WithEvents lblPaid As System.Windows.Forms.Label
     Friend WithEvents lblAmount As System.Windows.Forms.Label
 
-    Private Sub frmRetailSale_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmRetailSale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' All five product lists use the same query: products not deleted and not closed.
         FillCombo(cboProduct1, conSoft, "select ProductName from tblProductMaster where  DeleteMode='N'    and Status<>'Close' order by ProductName ", "ProductName", "")
         FillCombo(cboProduct2, conSoft, "select ProductName from tblProductMaster where  DeleteMode='N'    and Status<>'Close' order by ProductName ", "ProductName", "")

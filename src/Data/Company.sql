@@ -26,7 +26,8 @@ CREATE TABLE tblAccountMaster (
 INSERT INTO tblAccountMaster (AccountNo, AccountName, Groupp, Address1, ContactNo1, CashDisc, SalesMan) VALUES
   ('1', 'Anil Traders', 'Sundry Debtors', '5 Market Road', '9800000001', 0, 'Ramesh'),
   ('2', 'Bharat Stores', 'Sundry Debtors', '8 Station Road', '9800000002', 2, 'Ramesh'),
-  ('3', 'City Hotel', 'Sundry Debtors', '1 Civil Lines', '9800000003', 0, 'Suresh');
+  ('3', 'City Hotel', 'Sundry Debtors', '1 Civil Lines', '9800000003', 0, 'Suresh'),
+  ('4', 'Aqua Suppliers', 'Sundry Creditor', 'MIDC Area', '9800000004', 0, '');
 
 -- Students: the enrollment screen's records, also library users (Id 'A' + 7 digits).
 CREATE TABLE tblAdmission (
@@ -431,12 +432,16 @@ INSERT INTO tblGeneralMaster (GroupId, Groupp, Name) VALUES
   ('28', 'Session', '2011-12'),
   ('28', 'Session', '2012-13');
 
+-- Sales and purchase groups (the registers' Details From list).
 CREATE TABLE tblGroupMaster (
   GroupId TEXT,
   Groupp TEXT,
   Name TEXT,
   Status TEXT DEFAULT 'Open'
 );
+INSERT INTO tblGroupMaster (GroupId, Groupp, Name) VALUES
+  ('1', 'Sales', 'Sales'),
+  ('2', 'Purchase', 'Purchase');
 
 CREATE TABLE tblGuestMaster (
   GuestNo INTEGER,
@@ -651,6 +656,8 @@ CREATE TABLE tblSalesMaster3 (
 INSERT INTO tblSalesMaster3 (Dated, LessAmt, PayableAmount) VALUES
   ('2011-05-02 00:00:00', 10, 200);
 
+-- The SMS gateway of each screen that sends SMS: the retail sale's is the local stand-in
+-- (stubs/SmsGateway); the code appends "username=..." to the URL.
 CREATE TABLE tblSMSMaster (
   Pages TEXT,
   URL TEXT,
@@ -660,6 +667,8 @@ CREATE TABLE tblSMSMaster (
   TempId TEXT,
   SMSTypeNo TEXT
 );
+INSERT INTO tblSMSMaster (Pages, URL, UName, Pass, SenderId, TempId, SMSTypeNo) VALUES
+  ('Retail Sale', 'http://127.0.0.1:18025/sms?', 'demo', 'demo', 'PATHSW', '1', '1');
 
 -- Product batches with their sale rate.
 CREATE TABLE tblStockMaster (
