@@ -125,7 +125,7 @@ Partial Public Class frmRetailSale
                 myRow = myTable.Rows(0)
 
                 txtEntryNo.Text = myRow.Item("EntryNo").ToString
-                dtpDated.Text = myRow.Item("Dated").ToString
+                dtpDated.Text = String.Format("{0:" & dtpDated.CustomFormat & "}", myRow.Item("Dated"))
                 AccountNo = myRow.Item("AccountNo").ToString
                 cboAccountName.Text = myRow.Item("AccountName").ToString
                 lblAddress.Text = myRow.Item("Address").ToString
@@ -544,9 +544,9 @@ Partial Public Class frmRetailSale
 
         ' Example: 12 sold, 9 received, rate 30 and 250 paid gives Pending 3 and Amount 12 * 30 -
         ' 250 = 110.00.
-        Var2 = Format(CDec(Val(Val(Qty) * Val(Rate)) - Val(Var2)), "0.00")
+        Var3 = Format(CDec(Val(Val(Qty) * Val(Rate)) - Val(Var2)), "0.00")
         lblPending.Text = "Pending : " & (Val(Qty) - Val(ReturnQty))
-        lblPending.Text = lblPending.Text & "  Amount : " & Var2
+        lblPending.Text = lblPending.Text & "  Amount : " & Var3
     End Sub
 
 End Class
