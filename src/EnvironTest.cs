@@ -26,7 +26,7 @@ class EnvironTest
     }
 
     Console.WriteLine("Getting ABC environment variable ...");
-    String stringVar = GetEnvironmentVariable( "CLASSPATH" );
+    String stringVar = GetEnvironmentVariable( "ABC" );
     // A null result means the variable is absent from this process's environment block.
     if( stringVar == null )
     {
@@ -34,10 +34,11 @@ class EnvironTest
       return;
     }
 
-    Console.WriteLine( "CLASSPATH={0}", stringVar );
+    Console.WriteLine( "ABC={0}", stringVar );
 
+    SetEnvironmentVariable( "ABC", null );
     Console.WriteLine("Getting ABC environment variable ...");
-    stringVar = GetEnvironmentVariable( "CLASSPATH" );
+    stringVar = GetEnvironmentVariable( "ABC" );
     // This check passes only when the second read finds no variable.
     if( stringVar != null )
     {

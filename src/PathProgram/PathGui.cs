@@ -909,7 +909,7 @@ namespace PathProgram
 					string otherVarText = ""; // to be put in texfield for overview
 					// This can throw if the Environment key is missing, which the outer catch
 					// turns into a status message.
-					Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Environment");
+					Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("ENVIRONMENT\\");
 					String[] keys = myKey.GetValueNames();
 					String val = "";
 					// keys[i] is paired with the i-th stored value by position. This matches only
@@ -997,9 +997,9 @@ namespace PathProgram
 			Microsoft.Win32.RegistryKey mykey2 = mykeyLm.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment",true);
 			try // set system path variable 
 			{	
-				// Registry value names are case-insensitive, so "PATH" updates the same value read
-				// as "Path".
-				mykey2.SetValue("PATH",deleteLess);
+				// Written under the name it is read under ("Path"): Mono's registry tells case apart
+				// in value names.
+				mykey2.SetValue("Path",deleteLess);
 				this.STATUS = "Entry succesfully deleted...";
 				
 			}
@@ -1030,7 +1030,7 @@ namespace PathProgram
 
 			try
 			{	
-				mykey2.SetValue("PATH",oldTxt);
+				mykey2.SetValue("Path",oldTxt);
 				this.getSystemPath(); // update pathbox
 				this.STATUS = "System Path succesfully updated...";
 				
@@ -1068,7 +1068,7 @@ namespace PathProgram
 
 				try
 				{	
-					mykey2.SetValue("PATH",itemsLeft);
+					mykey2.SetValue("Path",itemsLeft);
 					STATUS = "PATH succesfully updated...";
 				}
 				catch(Exception e) // valueSetting error
@@ -1337,7 +1337,7 @@ namespace PathProgram
 			listBoxVarValues.Items.Clear();
 			keyListBox.Items.Clear();
 			
-			Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Environment");
+			Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("ENVIRONMENT\\");
 			String[] s4 = myKey.GetValueNames();
 			foreach(String s in s4) // se if anything else exist other than classpath... now we know that classpath is also a variable - do not print to UI
 			{
@@ -1365,7 +1365,7 @@ namespace PathProgram
 			listBoxVarValues.Items.Clear();
 			keyListBox.Items.Clear();
 
-			Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Environment",true);
+			Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("ENVIRONMENT\\",true);
 			// Creates a subkey with the same name as the value. Then the value itself is written,
 			// as a string, under Environment.
 			myKey.CreateSubKey(key);
@@ -1386,7 +1386,7 @@ namespace PathProgram
 			listBoxVarValues.Items.Clear();
 			keyListBox.Items.Clear();
 
-			Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Environment",true);
+			Microsoft.Win32.RegistryKey myKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("ENVIRONMENT\\",true);
 			// With throwOnMissing set to true, an ArgumentException is thrown if the name is no
 			// longer present.
 			myKey.DeleteValue(key,true);
