@@ -1,5 +1,5 @@
 #!/bin/sh
-# Start command of the C# programs under Mono: run.sh <PathProgram.exe or EnvironTest.exe>.
+# Start command of PathGui under Mono: run.sh <path of PathProgram.exe> (needs an X display).
 # Runs the program in its own folder (beside libwinapi.so and its .exe.config with the dllmap),
 # with the Notepad stand-in beside this script on the PATH.
 # Stand-in for the host's registry content: Windows always has the two Environment keys, Mono's
