@@ -22,6 +22,7 @@ Partial Class frmMaxUse
     Private Sub InitializeComponent()
         Me.cmdSure = New System.Windows.Forms.Button
         Me.cmdExit = New System.Windows.Forms.Button
+        Me.cmdPrint = New System.Windows.Forms.Button
         Me.rdoTittle = New System.Windows.Forms.RadioButton
         Me.rdoUser = New System.Windows.Forms.RadioButton
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
@@ -55,6 +56,18 @@ Partial Class frmMaxUse
         Me.cmdExit.TabIndex = 1026
         Me.cmdExit.Text = "E&xit"
         Me.cmdExit.UseVisualStyleBackColor = False
+        '
+        'cmdPrint
+        '
+        Me.cmdPrint.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.cmdPrint.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.cmdPrint.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdPrint.Location = New System.Drawing.Point(614, 19)
+        Me.cmdPrint.Name = "cmdPrint"
+        Me.cmdPrint.Size = New System.Drawing.Size(69, 36)
+        Me.cmdPrint.TabIndex = 1027
+        Me.cmdPrint.Text = "&Print"
+        Me.cmdPrint.UseVisualStyleBackColor = False
         '
         'rdoTittle
         '
@@ -132,6 +145,7 @@ Partial Class frmMaxUse
         Me.Controls.Add(Me.gridRegister)
         Me.Controls.Add(Me.cmdSure)
         Me.Controls.Add(Me.cmdExit)
+        Me.Controls.Add(Me.cmdPrint)
         Me.Controls.Add(Me.GroupBox2)
         Me.Name = "frmMaxUse"
         Me.Text = "Max Use"
@@ -144,6 +158,7 @@ Partial Class frmMaxUse
     End Sub
     Friend WithEvents cmdSure As System.Windows.Forms.Button
     Friend WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
     Friend WithEvents rdoTittle As System.Windows.Forms.RadioButton
     Friend WithEvents rdoUser As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox

@@ -147,7 +147,7 @@ Public Class frmMaxUse
         fillMaxUse()
     End Sub
 
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Print()
     End Sub
 
