@@ -3,7 +3,13 @@ Imports System.Drawing
 Namespace PATH.Tests
     ''' <summary>The hotel screens (rooms, room board, booking, guests, food) through their own handlers.</summary>
     Public Class HotelTests
+        Implements IDisposable
         Private ReadOnly company As String = IO.Path.Combine(NewDatabases(), "Soft1 1112.mdb")
+
+        ''' <summary>Closes the main window and whatever a test left open (the next test loads them afresh).</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            OnUi(Sub() Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(open) open.Close()))
+        End Sub
 
         ''' <summary>Opens a screen from the main window's menu (an MDI child of MDIForm).</summary>
         Private Shared Function Open(Of T As Form)(ByVal item As ToolStripMenuItem) As T
@@ -65,7 +71,6 @@ Namespace PATH.Tests
                      f.cboCategory.Text = "Standard" : f.txtRoomNo.Text = "G2" : f.txtRoomCharges.Text = "800"
                      Click(f, "CmdSave_Click")
                      Assert.Equal({"G1", "G2", "G1"}, BrowseAndDelete(f, f.txtRoomNo))
-                     f.Close()
                  End Sub)
             Assert.Equal({CObj("G1")}, Column("tblRoomMaster", "RoomNo"))
             Assert.Equal({CObj("Ready")}, Column("tblRoomMaster", "Status"))
@@ -83,7 +88,6 @@ Namespace PATH.Tests
                      Click(f, "CmdSave_Click")
                      f.cboCategory.Text = "Palace" : f.txtRoomNo.Text = "104"
                      Click(f, "CmdSave_Click")
-                     f.Close()
                  End Sub)
             Assert.Equal({"Room No is already exists.", "Invalid Room Category"}, Messages)
             Assert.Equal(3, Column("tblRoomMaster", "RoomNo").Count)
@@ -98,7 +102,6 @@ Namespace PATH.Tests
                      Assert.Equal({"101", "102", "103"}, {f.cmd101.Text, f.cmd102.Text, f.cmd103.Text})
                      Assert.Equal({Color.LimeGreen, Color.Red, Color.Yellow}, {f.cmd101.BackColor, f.cmd102.BackColor, f.cmd103.BackColor})
                      Assert.False(f.cmd104.Visible)
-                     f.Close()
                  End Sub)
         End Sub
 
@@ -115,7 +118,6 @@ Namespace PATH.Tests
                      Click(f, "cmd101_Click")
                      Assert.Equal({"2", "101", "Deluxe"}, {My.Forms.frmRoomBooking1.txtBookingNo.Text, My.Forms.frmRoomBooking1.CboRoomNo.Text, My.Forms.frmRoomBooking1.txtCategory.Text})
                      Click(My.Forms.frmRoomBooking1, "CmdExit_Click")
-                     f.Close()
                  End Sub)
             Assert.Equal({CObj("Ready"), "CheckIn", "Ready"}, Column("tblRoomMaster", "Status"))
             Assert.Empty(Messages)
@@ -138,13 +140,17 @@ Namespace PATH.Tests
                      Click(f, "CboRoomNo_SelectedIndexChanged")
                      Click(f, "cmdSave_Click")
                      Assert.Equal("Save successfully.", f.lblMsg.Text)
+                     Click(f, "CmdUpdate_Click")
                      f.txtPurpose.Text = "Business"
+                     Click(f, "cmdSave_Click")
+                     Assert.Equal("Update successfully.", f.lblMsg.Text)
+                     f.txtTo.Text = "Delhi"
                      Click(f, "cmdUpdateAc_Click")
                      PickPicture(f, f.OpenFileDialog1, "cmdIDProff_Click")
                      Click(f, "CmdNew_Click")
                      f.txtSearch.Text = "2"
                      Press(f, "txtSearchInvNo_KeyDown", Keys.Enter)
-                     Assert.Equal("Business", f.txtPurpose.Text)
+                     Assert.Equal({"Business", "Delhi"}, {f.txtPurpose.Text, f.txtTo.Text})
                      Click(f, "cmdCheckOut_Click")
                  End Sub)
             Assert.Equal({CObj("CheckIn"), "CheckOut"}, Column("tblRoomBooking", "Status"))
@@ -154,7 +160,6 @@ Namespace PATH.Tests
             OnUi(Sub()
                      Dim f = Application.OpenForms.OfType(Of frmRoomBooking1).Single()
                      Click(f, "CmdDelete_Click")
-                     f.Close()
                  End Sub)
             Assert.Equal({CObj(1L)}, Column("tblRoomBooking", "BookingNo"))
             Assert.Equal({CObj("Ready"), "CheckIn", "CheckOut"}, Column("tblRoomMaster", "Status"))
@@ -174,7 +179,6 @@ Namespace PATH.Tests
                      f.dtpDeparture.Value = f.dtpArrival.Value.AddDays(days)
                      f.txtDisc.Text = disc : f.txtAdvance.Text = advance
                      Click(f, "cmdSave_Click")
-                     f.Close()
                  End Sub)
             Dim saved = Query(company, "select printf('%.2f|%.2f|%.2f|%.2f|%.2f|%.2f|', Total, GSTAmt, IGSTAmt, CGSTAmt, SGSTAmt, NetAmount) || InWords from tblRoomBooking")
             Assert.Equal(String.Join("|", Format(charges * days, "0.00"), gst, gst, half, half, net, words), saved(0))
@@ -200,7 +204,6 @@ Namespace PATH.Tests
                          Assert.Equal(New Size(2, 2), shown(2).Image.Size)
                      Next
                      Assert.Equal({"Asha Rao", "Vikram Das", "Asha Rao"}, BrowseAndDelete(f, f.txtName))
-                     f.Close()
                  End Sub)
             Assert.Equal({CObj("Nagpur")}, Column("tblCusId", "City1"))
             Assert.Equal(Enumerable.Repeat("Update Successfully.", 3).Concat({"Do you want to delete the record ?"}), Messages)
@@ -222,7 +225,6 @@ Namespace PATH.Tests
                      f.txtName.Text = "Paneer Tikka"
                      Click(f, "CmdSubmit_Click")
                      Assert.Equal({"Dal Fry", "Paneer Tikka", "Dal Fry"}, BrowseAndDelete(f, f.txtName))
-                     f.Close()
                  End Sub)
             Assert.Equal({CObj("Dal Fry")}, Column("tblFoodMaster", "FName"))
             Assert.Equal(70.0, CDbl(Column("tblFoodMaster", "RateHalf")(0)))
