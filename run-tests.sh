@@ -6,7 +6,7 @@ dotnet build tests/Tests.vbproj -nologo -v q || exit 1
 out=$(mktemp)
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow "$@" | tee "$out"
+timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow "$@" | tee "$out"
 status=${PIPESTATUS[0]}
 summary=$(grep -E "^=== TEST EXECUTION SUMMARY ===" -A3 "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
 total=$(echo "$summary" | grep -oE "Total: [0-9]+" | grep -oE "[0-9]+")

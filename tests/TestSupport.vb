@@ -105,18 +105,10 @@ Namespace PATH.Tests
 
         ''' <summary>Runs SQL straight on a database file (setting up what a test needs).</summary>
         Public Sub Exec(ByVal file As String, ByVal sql As String, ParamArray values() As Object)
-            Using con As New SqliteConnection("Data Source=" & file)
-                con.Open()
-                Using cmd As New SqliteCommand(sql, con)
-                    For Each value In values
-                        cmd.Parameters.Add(New SqliteParameter With {.Value = value})
-                    Next
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
+            Query(file, sql, values)
         End Sub
 
-        ''' <summary>Reads the first column of a query straight from a database file.</summary>
+        ''' <summary>Runs SQL straight on a database file and gives the first column of its rows.</summary>
         Public Function Query(ByVal file As String, ByVal sql As String, ParamArray values() As Object) As List(Of Object)
             Dim result As New List(Of Object)
             Using con As New SqliteConnection("Data Source=" & file)
