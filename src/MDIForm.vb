@@ -8,6 +8,7 @@ Public Class MDIForm
         dtpFYear2.Value = New Date(firstYear + 1, 3, 31)
         dtpToday.Value = Today
         loadindividualControl("select * from tblControl")
+        chkFastTrack.Checked = (FastTrack = "True")
     End Sub
 
     Private Sub OpenScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRoomMaster.Click, mnuRoomStatus.Click, mnuRoomBooking.Click, mnuGuestMaster.Click, mnuFoodMaster.Click, mnuRetailSale.Click, mnuRegister.Click, mnuDayBook.Click, mnuDayWiseSales.Click, mnuBookSearch.Click, mnuBookIssueUserWise.Click, mnuCirculationReport.Click, mnuMaxUse.Click, mnuStudentEnrollment.Click, mnuInsertImage.Click, mnuImageTable.Click

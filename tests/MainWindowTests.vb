@@ -4,7 +4,7 @@ Namespace PATH.Tests
         <Fact>
         Public Sub MainWindowTakesTheCompanysYearAndSettings()
             Dim company = IO.Path.Combine(NewDatabases(), "Soft1 1112.mdb")
-            Exec(company, "update tblControl set ExitAlert = 'No', GST = 'True'")
+            Exec(company, "update tblControl set ExitAlert = 'No', FastTrack = 'True'")
             OnUi(Sub()
                      Dim main = My.Forms.MDIForm
                      main.Show()
@@ -12,6 +12,7 @@ Namespace PATH.Tests
                      Assert.Equal(New Date(2012, 3, 31), main.dtpFYear2.Value.Date)
                      Assert.Equal(Today, main.dtpToday.Value.Date)
                      Assert.False(main.mnuVATMaster.Available)
+                     Assert.True(main.chkFastTrack.Checked)
                      main.Close()
                  End Sub)
             Assert.Equal("No", ExitAlert)

@@ -241,7 +241,7 @@ CREATE TABLE tblControl (
   SalesBatchAscending TEXT DEFAULT 'True',
   DisplayLastEntry TEXT DEFAULT 'False',
   ScreenResolution TEXT DEFAULT '1024x768',
-  GST TEXT DEFAULT 'False',
+  GST TEXT DEFAULT 'True',
   GSTInclusive TEXT DEFAULT 'False',
   CalculateSales2Stock TEXT DEFAULT 'False',
   CalculateSales3Stock TEXT DEFAULT 'False',
