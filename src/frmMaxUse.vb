@@ -163,6 +163,8 @@ Public Class frmMaxUse
             reportdaStudent = New OleDbDataAdapter(strQuery, conSoft)
             reportdaStudent.Fill(reportds, "QryCompany")
             reportdaStudent.Dispose()
+            ' The ranking that Sure made (name and total, most used first).
+            strQuery1 = "Select Name,Total from tblMaxUse order by Total desc"
             reportdaIssue = New OleDbDataAdapter(strQuery1, conSoft)
             reportdaIssue.Fill(reportds, "QryIssue")
             reportdaIssue.Dispose()

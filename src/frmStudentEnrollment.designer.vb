@@ -893,7 +893,7 @@ Partial Class frmStudentEnrollment
         '
         'dtpAgeOn
         '
-        Me.dtpAgeOn.CustomFormat = "yy-MMM-dd"
+        Me.dtpAgeOn.CustomFormat = "dd-MMM-yy"
         Me.dtpAgeOn.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpAgeOn.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpAgeOn.Location = New System.Drawing.Point(276, 113)

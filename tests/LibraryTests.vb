@@ -110,6 +110,22 @@ Namespace PATH.Tests
         End Sub
 
         <Fact>
+        Public Sub MaxUsePrintsTheTitleRankingMostUsedFirst()
+            Exec(company, "insert into tblBookCirculation (IssueNo, Dated, UserNo, Tittle) values ('4', '2011-08-01', 'A0000002', 'Godaan'), ('5', '2011-08-02', 'A0000001', 'Godaan'), ('6', '2011-08-03', 'A0000001', 'The Guide')")
+            OnUi(Sub()
+                     My.Forms.MDIForm.Show()
+                     My.Forms.MDIForm.mnuMaxUse.PerformClick()
+                     Click(My.Forms.frmMaxUse, "cmdSure_Click")
+                     Click(My.Forms.frmMaxUse, "cmdPrint_Click")
+                     Application.OpenForms.OfType(Of frmReport)().Last().Close()
+                     My.Forms.MDIForm.Close()
+                 End Sub)
+            Dim printed = File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath(), "CryCirculation.txt")).SkipWhile(Function(line) line <> "QryIssue")
+            Assert.Equal({"QryIssue", "Name" & vbTab & "Total", "Godaan" & vbTab & "3", "The Guide" & vbTab & "2", "Malgudi Days" & vbTab & "1", ""}, printed)
+            Assert.Empty(Messages)
+        End Sub
+
+        <Fact>
         Public Sub StudentEnrollmentSavesANewStudentWithFeeStatusThenDeletesIt()
             OnUi(Sub()
                      Dim screen As New frmStudentEnrollment
@@ -122,8 +138,10 @@ Namespace PATH.Tests
                      screen.cboBatch.Text = "Morning"
                      screen.txtCRoll.Text = "7"
                      screen.cboBranchA.Text = "Mechanical"
+                     screen.dtpAgeOn.Value = #12/15/2026#
                      Click(screen, "CmdSubmit_Click")
                      Assert.Equal("Save Successfully.", screen.lblMsg.Text)
+                     Assert.Equal({CObj(#12/15/2026#)}, Query(company, "select AgeOn from tblAdmission where Id = 'A0000003'"))
                      Assert.Equal({"Neha  Joshi"}, Query(company, "select Name from tblAdmission where Id = 'A0000003'"))
                      Assert.Equal({"Y"}, Query(company, "select PaidApr from tblFeeStatus where AdmNo = 'A0000003'"))
                      Click(screen, "CmdDelete_Click")
@@ -174,21 +192,27 @@ Namespace PATH.Tests
         End Sub
 
         <Fact>
-        Public Sub InsertImageStoresEachNumberedFileAsAPhoto()
-            File.WriteAllBytes(IO.Path.Combine(folder, "1.jpg"), {1})
-            File.WriteAllBytes(IO.Path.Combine(folder, "2.jpg"), {2, 2})
+        Public Sub InsertImageGivesAStudentEnrolledOnScreenAPhotoAndSignature()
+            File.WriteAllBytes(IO.Path.Combine(folder, "3.jpg"), {1})
+            File.WriteAllBytes(IO.Path.Combine(folder, "3.png"), {2, 2})
             OnUi(Sub()
-                     Dim screen As New frmInsertImage
-                     screen.Show()
-                     screen.txtPath.Text = folder & "/"
-                     screen.txtFileName.Text = "1"
-                     screen.txtTo.Text = "2"
-                     screen.txtType.Text = ".jpg"
+                     My.Forms.MDIForm.Show()
+                     My.Forms.MDIForm.mnuStudentEnrollment.PerformClick()
+                     Dim student = My.Forms.frmStudentEnrollment
+                     Click(student, "CmdNew_Click")
+                     student.txtFirst.Text = "Neha" : student.cboBatch.Text = "Morning" : student.txtCRoll.Text = "7" : student.cboBranchA.Text = "Mechanical"
+                     Click(student, "CmdSubmit_Click")
+                     My.Forms.MDIForm.mnuInsertImage.PerformClick()
+                     Dim screen = My.Forms.frmInsertImage
+                     screen.txtPath.Text = folder & "/" : screen.txtFileName.Text = "3" : screen.txtTo.Text = "1" : screen.txtType.Text = ".jpg"
+                     Click(screen, "cmdInsert_Click")
+                     screen.cboType.Text = "Signature" : screen.txtType.Text = ".png"
                      Click(screen, "cmdInsert_Click")
                      Assert.Equal("Insert Successfully", screen.lblMsg.Text)
-                     screen.Close()
+                     My.Forms.MDIForm.Close()
                  End Sub)
-            Assert.Equal({New Byte() {1}, New Byte() {2, 2}}, Query(company, "select Photo from tblAdmissionMaster order by AdmNo"))
+            Assert.Equal({New Byte() {1}}, Query(company, "select Photo from tblAdmission where Id = 'A0000003'"))
+            Assert.Equal({New Byte() {2, 2}}, Query(company, "select Signature from tblAdmission where Id = 'A0000003'"))
         End Sub
 
         <Fact>

@@ -107,6 +107,7 @@ CREATE TABLE tblAdmission (
   CRollNo TEXT,
   Batch TEXT,
   Photo BLOB,
+  Signature BLOB,
   DeleteMode TEXT DEFAULT 'N',
   DateTime1 DATETIME
 );
@@ -114,13 +115,13 @@ INSERT INTO tblAdmission (Id, SLNo, RollNo, Dated, Tittle, FirstName, Surname, N
   ('A0000001', '1', '101', '2011-06-01 00:00:00', 'Ms.', 'Asha', 'Patil', 'Asha Patil', 'Suresh Patil', '1993-02-14 00:00:00', 'Female', 'Indian', 'General', 'Computer Science', '2011-12', 'Morning', 'N', 'N'),
   ('A0000002', '2', '102', '2011-06-01 00:00:00', 'Mr.', 'Rahul', 'Deshmukh', 'Rahul Deshmukh', 'Anil Deshmukh', '1992-09-30 00:00:00', 'Male', 'Indian', 'OBC', 'Mechanical', '2011-12', 'Evening', 'Y', 'N');
 
--- Student photos and signatures that frmInsertImage loads by admission number.
-CREATE TABLE tblAdmissionMaster (
-  AdmNo TEXT,
-  Photo BLOB,
-  Signature BLOB
-);
-INSERT INTO tblAdmissionMaster (AdmNo) VALUES ('A0000001'), ('A0000002');
+-- Student photos and signatures that frmInsertImage loads by admission number: the students of
+-- tblAdmission (AdmNo is their Id); its updates reach tblAdmission.
+CREATE VIEW tblAdmissionMaster AS SELECT Id AS AdmNo, Photo, Signature FROM tblAdmission;
+CREATE TRIGGER tblAdmissionMaster_update INSTEAD OF UPDATE ON tblAdmissionMaster
+BEGIN
+  UPDATE tblAdmission SET Photo = new.Photo, Signature = new.Signature WHERE Id = old.AdmNo;
+END;
 
 -- Book issues: read by the circulation, user-wise issue and most-used screens; no screen writes them.
 CREATE TABLE tblBookCirculation (
