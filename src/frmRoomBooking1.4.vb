@@ -467,6 +467,8 @@ Partial Public Class frmRoomBooking1
 
     Private Sub cmdUpdateAc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUpdateAc.Click
         flagInsert = False
+        txtFormat()
+        Call TotalCalculation()
         Call Submit()
         MsgBox("Update successfully.")
     End Sub

@@ -133,9 +133,7 @@ Namespace PATH.Tests
                      Click(f, "CmdNew_Click")
                      Assert.Equal("2", f.txtBookingNo.Text)
                      Assert.InRange(f.dtpArrival.Value, My.Forms.MDIForm.dtpFYear1.Value, My.Forms.MDIForm.dtpFYear2.Value)
-                     f.txtGuestNo.Text = "1"
-                     Press(f, "txtGuestNo_KeyDown", Keys.Enter)
-                     Assert.Equal("Ravi Sharma", f.txtGuestName.Text)
+                     f.txtGuestName.Text = "Ravi Sharma"
                      f.CboRoomNo.Text = "101"
                      Click(f, "CboRoomNo_SelectedIndexChanged")
                      Click(f, "cmdSave_Click")
@@ -164,6 +162,50 @@ Namespace PATH.Tests
             Assert.Equal({CObj(1L)}, Column("tblRoomBooking", "BookingNo"))
             Assert.Equal({CObj("Ready"), "CheckIn", "CheckOut"}, Column("tblRoomMaster", "Status"))
             Assert.Equal({"Update successfully.", "Id Proff Image Insert successfully.", "Do you want to delete the record ?"}, Messages)
+        End Sub
+
+        <Fact>
+        Public Sub BookingFindsAGuestMasterGuestByNumberButNotADeletedOne()
+            OnUi(Sub()
+                     Dim f = Open(Of frmRoomBooking1)(My.Forms.MDIForm.mnuRoomBooking)
+                     Dim g = Open(Of frmGuestMaster)(My.Forms.MDIForm.mnuGuestMaster)
+                     For Each guest In {"Asha Rao", "Vikram Das"}
+                         Click(g, "CmdNew_Click")
+                         g.txtName.Text = guest
+                         Click(g, "CmdSubmit_Click")
+                     Next
+                     Click(g, "CmdDelete_Click")
+                     Click(g, "CmdUpdate_Click")
+                     g.txtAddress.Text = "5 Hill Road" : g.txtCity.Text = "Nagpur" : g.txtNationality.Text = "Indian"
+                     g.txtContact.Text = "9833333333" : g.cboICardType.Text = "PAN" : g.txtICardNo.Text = "P1234"
+                     Click(g, "CmdSubmit_Click")
+                     Click(f, "CmdNew_Click")
+                     f.txtGuestNo.Text = "1"
+                     Press(f, "txtGuestNo_KeyDown", Keys.Enter)
+                     Assert.Equal({"1", "Asha Rao", "", "5 Hill Road", "Nagpur", "", "Indian", "9833333333", "PAN", "P1234"}, {f.txtGuestNo.Text, f.txtGuestName.Text, f.txtCompany.Text, f.txtAddress.Text, f.txtCity.Text, f.cboSex.Text, f.cboNationality.Text, f.txtMobileNo.Text, f.cboIDType.Text, f.txtIdNo.Text})
+                     f.txtGuestNo.Text = "2"
+                     Press(f, "txtGuestNo_KeyDown", Keys.Enter)
+                     Assert.Equal({"", ""}, {f.txtGuestNo.Text, f.txtGuestName.Text})
+                 End Sub)
+        End Sub
+
+        <Fact>
+        Public Sub UpdateAcAfterSearchingAnEarlierBookingKeepsItsOwnTotals()
+            AddRooms()
+            OnUi(Sub()
+                     Dim f = Open(Of frmRoomBooking1)(My.Forms.MDIForm.mnuRoomBooking)
+                     For Each room In {"101", "103"}
+                         Click(f, "CmdNew_Click")
+                         f.CboRoomNo.Text = room
+                         Click(f, "CboRoomNo_SelectedIndexChanged")
+                         Click(f, "cmdSave_Click")
+                     Next
+                     f.txtSearch.Text = "2"
+                     Press(f, "txtSearchInvNo_KeyDown", Keys.Enter)
+                     Click(f, "cmdUpdateAc_Click")
+                 End Sub)
+            Dim saved = Query(company, "select printf('%.2f|%.2f|', Total, NetAmount) || InWords from tblRoomBooking where BookingNo=2")
+            Assert.Equal({CObj("1000.00|1120.00|ONE THOUSAND ONE HUNDRED TWENTY RUPEES ONLY.")}, saved)
         End Sub
 
         <Theory>

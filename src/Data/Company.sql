@@ -443,22 +443,12 @@ INSERT INTO tblGroupMaster (GroupId, Groupp, Name) VALUES
   ('1', 'Sales', 'Sales'),
   ('2', 'Purchase', 'Purchase');
 
--- Regular guests, looked up by number on the room booking; no screen enters them.
-CREATE TABLE tblGuestMaster (
-  GuestNo INTEGER,
-  GuestName TEXT,
-  Company TEXT,
-  Address TEXT,
-  City TEXT,
-  Sex TEXT,
-  Nationality TEXT,
-  MobileNo TEXT,
-  IdType TEXT,
-  IdNo TEXT
-);
-INSERT INTO tblGuestMaster (GuestNo, GuestName, Company, Address, City, Sex, Nationality, MobileNo, IdType, IdNo) VALUES
-  (1, 'Ravi Sharma', 'Sharma Textiles', '4 Park Street', 'Nagpur', 'Male', 'Indian', '9811111111', 'Aadhaar Card', 'A1234'),
-  (2, 'Meena Iyer', '', '22 Lake Road', 'Pune', 'Female', 'Indian', '9822222222', 'Passport', 'P5678');
+-- The guests that frmGuestMaster keeps in tblCusId and has not marked deleted, under the names
+-- the room booking's Guest No lookup reads; tblCusId has no Company or Sex.
+CREATE VIEW tblGuestMaster AS
+  SELECT CustomerNo AS GuestNo, Name AS GuestName, '' AS Company, Address, City1 AS City, '' AS Sex,
+    Nationality, ContactNo AS MobileNo, Identityy AS IdType, IdNo
+  FROM tblCusId WHERE DeleteMode = 'N';
 
 -- The day book's scratch table.
 CREATE TABLE tblLedger (
