@@ -239,10 +239,11 @@ Partial Module ModFunction
         DA.Fill(DT)
         With Combo
             .Items.Clear()
-            ' The table is set as DataSource only after the old items are cleared. The display and
-            ' value members below are applied to this new table.
-            .DataSource = DT
+            ' The table is set as DataSource only after the old items are cleared. DisplayMember
+            ' comes first, so the row DataSource selects shows (and raises TextChanged and
+            ' SelectedIndexChanged with) its value, not the row type.
             .DisplayMember = DisplayMember
+            .DataSource = DT
             ' With an empty ValueMember, SelectedValue returns the whole DataRowView rather than a
             ' column value.
             If ValueMember <> "" Then .ValueMember = ValueMember

@@ -126,10 +126,12 @@ Partial Public Class frmRetailSale
 
                 txtEntryNo.Text = myRow.Item("EntryNo").ToString
                 dtpDated.Text = String.Format("{0:" & dtpDated.CustomFormat & "}", myRow.Item("Dated"))
+                ' The salesman comes first: its SelectedIndexChanged refills the account list and
+                ' clears the account and address.
+                cboSalesMan.Text = myRow.Item("SalesMan").ToString
                 AccountNo = myRow.Item("AccountNo").ToString
                 cboAccountName.Text = myRow.Item("AccountName").ToString
                 lblAddress.Text = myRow.Item("Address").ToString
-                cboSalesMan.Text = myRow.Item("SalesMan").ToString
 
                 cboProduct1.Text = myRow.Item("ProductName1").ToString
                 cboBatch1.Text = myRow.Item("BatchNo1").ToString

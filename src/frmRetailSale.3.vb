@@ -473,7 +473,9 @@ Partial Public Class frmRetailSale
         getSQLResultReports("Delete from tblReports", False)
         strQuery = "Select AccountNo,AccountName,SalesMan from tblAccountMaster where Groupp='Sundry Debtors' order by AccountName"
         mytable2 = getSQLResult(strQuery, False)
-        For i = 0 To mytable2.Rows.Count - 1
+        ' i is Calculate's own: setting cboAccountName.Text below can run PendingJar, which loops
+        ' with the module's i.
+        For i As Integer = 0 To mytable2.Rows.Count - 1
             ' cboAccountName and SalesMan are set before Total() is called for each product, and
             ' they stay changed after the run ends.
             cboAccountName.Text = mytable2.Rows(i).Item(1).ToString

@@ -21,21 +21,19 @@ Namespace PATH.Tests
             Return Query(company, sql).Select(Function(value) value.ToString()).ToList()
         End Function
 
-        ''' <summary>Bharat Stores (cash discount 2): jars 10 sold, 4 back, 100 paid; jars 5 and bottles 6 (2 back), 50 paid.</summary>
+        ''' <summary>Bharat Stores (Ramesh, cash discount 2): jars 10 sold, 4 back, 100 paid; jars 5 and bottles 6 (2 back), 50 paid. City Hotel (Suresh): bottles 4.</summary>
         Private Sub AddSales()
-            Exec(company, "insert into tblRetailSale(EntryNo,Dated,AccountNo,AccountName,SalesMan,ProductName1,Qty1,ReturnQty1,ProductName2,Qty2,ReturnQty2,Payment) values " &
-                 "('R0000001','2011-06-01 00:00:00','2','Bharat Stores','Ramesh','Water Jar 20L',10,4,'',0,0,100), ('R0000002','2011-06-02 00:00:00','2','Bharat Stores','Ramesh','Water Jar 20L',5,0,'Water Bottle 1L',6,2,50)")
+            Exec(company, "insert into tblRetailSale(EntryNo,Dated,AccountNo,AccountName,Address,SalesMan,ProductName1,Qty1,ReturnQty1,ProductName2,Qty2,ReturnQty2,Payment) values " &
+                 "('R0000001','2011-06-01 00:00:00','2','Bharat Stores','8 Station Road','Ramesh','Water Jar 20L',10,4,'',0,0,100), ('R0000002','2011-06-02 00:00:00','2','Bharat Stores','8 Station Road','Ramesh','Water Jar 20L',5,0,'Water Bottle 1L',6,2,50), " &
+                 "('R0000003','2011-06-03 00:00:00','3','City Hotel','1 Civil Lines','Suresh','Water Bottle 1L',4,0,'',0,0,0)")
         End Sub
 
-        ''' <summary>Starts a sale for Bharat Stores: 10 jars of batch J-01, 4 back, 200 paid.</summary>
+        ''' <summary>Starts a sale for Bharat Stores under the salesman New shows (Ramesh, the first): 10 jars of the batch shown (J-02, the newest), 4 back, 200 paid.</summary>
         Private Shared Sub EnterSale(ByVal f As frmRetailSale)
             Click(f, "CmdNew_Click")
-            Click(f, "cboSalesMan_GotFocus")
-            f.cboSalesMan.Text = "Ramesh"
             f.cboAccountName.Text = "Bharat Stores"
             f.cboProduct1.Text = "Water Jar 20L"
             Click(f, "cboBatch1_GotFocus")
-            f.cboBatch1.Text = "J-01"
             f.txtQty1.Text = "10" : f.txtReturnQty1.Text = "4" : f.txtPayment.Text = "200"
         End Sub
 
@@ -44,16 +42,17 @@ Namespace PATH.Tests
             OnUi(Sub()
                      Dim f = Open(Of frmRetailSale)(Function(m) m.mnuRetailSale)
                      EnterSale(f)
+                     Assert.Equal({"Anil Traders", "Bharat Stores"}, f.cboAccountName.Items.Cast(Of Object).Select(AddressOf f.cboAccountName.GetItemText))
                      Assert.Equal("R0000001", f.txtEntryNo.Text)
                      Assert.Equal("8 Station Road", f.lblAddress.Text)
                      Click(f, "CmdSave_Click")
                      Assert.Equal("Save Successfully.", f.lblMsg.Text)
-                     Assert.Equal("R0000001 2 Ramesh P1 1 J-01 10 4 200 N", Rows("select EntryNo||' '||AccountNo||' '||SalesMan||' '||ProductId1||' '||BatchId1||' '||BatchNo1||' '||Qty1||' '||ReturnQty1||' '||Payment||' '||Transfer from tblRetailSale").Single())
+                     Assert.Equal("R0000001 2 Ramesh P1 2 J-02 10 4 200 N", Rows("select EntryNo||' '||AccountNo||' '||SalesMan||' '||ProductId1||' '||BatchId1||' '||BatchNo1||' '||Qty1||' '||ReturnQty1||' '||Payment||' '||Transfer from tblRetailSale").Single())
                      Click(f, "CmdUpdate_Click")
                      f.txtQty1.Text = "12"
                      Click(f, "CmdSave_Click")
                      Assert.Equal("Update Successfully.", f.lblMsg.Text)
-                     Assert.Equal("12 1", Rows("select Qty1||' '||BatchId1 from tblRetailSale").Single())
+                     Assert.Equal("12 2", Rows("select Qty1||' '||BatchId1 from tblRetailSale").Single())
                      Click(f, "CmdDelete_Click")
                      Assert.Equal("Delete successfully.", f.lblMsg.Text)
                      f.Close()
@@ -65,27 +64,26 @@ Namespace PATH.Tests
         <Fact>
         Public Sub RetailSalesAreBrowsedSearchedAndPicked()
             AddSales()
-            Exec(company, "insert into tblRetailSale(EntryNo,AccountName,Dated,Payment) values ('R0000003','City Hotel','2011-06-03 00:00:00',0)")
             OnUi(Sub()
                      Dim f = Open(Of frmRetailSale)(Function(m) m.mnuRetailSale)
                      Assert.Equal("City Hotel", f.cboAccountName.Text)
+                     Click(f, "CmdNew_Click")
+                     Click(f, "cmdOut2_Click")
+                     Assert.True(f.txtQty1.ReadOnly)
                      Click(f, "cmdFirst_Click")
                      Assert.Equal("R0000001 10 100.00", f.txtEntryNo.Text & " " & f.txtQty1.Text & " " & f.txtPayment.Text)
                      Click(f, "cmdPrev_Click")
                      Click(f, "cmdNext_Click")
                      Assert.Equal("Water Bottle 1L", f.cboProduct2.Text)
                      Click(f, "cmdLast_Click")
-                     Assert.Equal("R0000003", f.txtEntryNo.Text)
+                     Assert.Equal("R0000003 City Hotel 1 Civil Lines", String.Join(" ", f.txtEntryNo.Text, f.cboAccountName.Text, f.lblAddress.Text))
                      f.txtSearch.Text = "1"
                      Click(f, "cmdSearch_Click")
-                     Assert.Equal("R0000001", f.txtEntryNo.Text)
+                     Assert.Equal("R0000001 Bharat Stores 8 Station Road", String.Join(" ", f.txtEntryNo.Text, f.cboAccountName.Text, f.lblAddress.Text))
                      Click(f, "cmdGrid_Click")
                      f.gridView.CurrentCell = New DataGridCell(1, 0)
                      Assert.Equal("R0000002", f.txtEntryNo.Text)
                      Click(f, "cmdClose_Click")
-                     Click(f, "CmdNew_Click")
-                     Click(f, "cmdOut2_Click")
-                     Assert.True(f.txtQty1.ReadOnly)
                      f.Close()
                  End Sub)
             Assert.Empty(Messages)
@@ -100,7 +98,7 @@ Namespace PATH.Tests
                          EnterSale(f)
                          Click(f, "CmdSave_Click")
                          Click(f, "CmdNew_Click")
-                         Assert.Equal("Water Jar 20L J-01", f.cboProduct1.Text & " " & f.cboBatch1.Text)
+                         Assert.Equal("Water Jar 20L J-02", f.cboProduct1.Text & " " & f.cboBatch1.Text)
                          f.cboAccountName.Text = "City Hotel"
                          f.txtPayment.Text = "60"
                          Press(f, "txtPayment_KeyDown", Keys.Enter)
@@ -154,21 +152,22 @@ Namespace PATH.Tests
             Dim report As New List(Of String), pending = -1
             OnUi(Sub()
                      Dim f = Open(Of frmRetailSale)(Function(m) m.mnuRetailSale)
+                     Click(f, "CmdNew_Click")
                      Click(f, "cmdReports_Click")
                      Dim shown = CType(My.Forms.frmRetailSaleReport.gridView.DataSource, DataTable)
                      report.AddRange(shown.Rows.Cast(Of DataRow).Select(Function(row) String.Join(" ", row.ItemArray)))
                      Click(f, "cmdTransfer_Click")
                      Dim transfer = My.Forms.frmRetailSaleTransfer
-                     Assert.Equal(2, CType(transfer.gridView.DataSource, DataTable).Rows.Count)
+                     Assert.Equal(3, CType(transfer.gridView.DataSource, DataTable).Rows.Count)
                      Click(transfer, "cmdTransfer_Click")
                      pending = CType(transfer.gridView.DataSource, DataTable).Rows.Count
                      transfer.Close()
                      My.Forms.frmRetailSaleReport.Close()
                      f.Close()
                  End Sub)
-            Assert.Equal({"Bharat Stores Water Bottle 1L Ramesh 6 2 150", "Bharat Stores Water Jar 20L Ramesh 15 4 0"}, report)
+            Assert.Equal({"Bharat Stores Water Bottle 1L Ramesh 6 2 150", "Bharat Stores Water Jar 20L Ramesh 15 4 0", "City Hotel Water Bottle 1L Suresh 4 0 0"}, report)
             Assert.Equal(0, pending)
-            Assert.Equal({"Y", "Y"}, Rows("select Transfer from tblRetailSale"))
+            Assert.Equal({"Y", "Y", "Y"}, Rows("select Transfer from tblRetailSale"))
             Assert.Equal({"Success", "Transfer successfully."}, Messages)
         End Sub
 
