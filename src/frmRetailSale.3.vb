@@ -494,7 +494,8 @@ Partial Public Class frmRetailSale
                     ' T1 to T3 hold account, product and salesman, and C1 to C3 hold quantity,
                     ' returned quantity and payment.
                     If Val(Qty) <> "0" Then getSQLResultReports("Insert into tblReports(T1,T2,T3,C1,C2,C3) values('" & Replace(cboAccountName.Text, "'", "''") & "','" & Replace(Var1, "'", "''") & "','" & Replace(SalesMan, "'", "''") & "','" & Qty & "','" & ReturnQty & "','" & Var2 & "')", False)
-                    flagPayment = False
+                    ' The payment stays with the first product that has a row.
+                    If Val(Qty) <> "0" Then flagPayment = False
                 Next
             End If
         Next
@@ -509,7 +510,8 @@ Partial Public Class frmRetailSale
         ' Lists only open, non-deleted Sundry Debtors accounts for the chosen salesman.
         FillCombo(cboAccountName, conSoft, "Select AccountName from tblAccountMaster where Groupp='Sundry Debtors' and  DeleteMode='N' and SalesMan='" & Replace(cboSalesMan.Text, "'", "''") & "'  and Status<>'Close' order by AccountName", "AccountName", "")
         ' The account and address are cleared so that a customer from the previous salesman is not
-        ' left showing.
+        ' left showing. No row stays selected, so picking the first account still counts as a change.
+        cboAccountName.SelectedIndex = -1
         cboAccountName.Text = ""
         lblAddress.Text = ""
     End Sub

@@ -149,25 +149,29 @@ Namespace PATH.Tests
         <Fact>
         Public Sub ReportsCalculatePendingSalesAndTransferMarksThem()
             AddSales()
+            Exec(company, "insert into tblRetailSale(EntryNo,Dated,AccountName,SalesMan,ProductName1,Qty1,ReturnQty1,Payment) values ('R0000004','2011-06-04 00:00:00','Anil Traders','Ramesh','Water Jar 20L',3,0,30)")
             Dim report As New List(Of String), pending = -1
             OnUi(Sub()
                      Dim f = Open(Of frmRetailSale)(Function(m) m.mnuRetailSale)
                      Click(f, "CmdNew_Click")
+                     ' The first account of the salesman's list, picked from the list.
+                     f.cboAccountName.SelectedIndex = 0
+                     Assert.Equal("5 Market Road", f.lblAddress.Text)
                      Click(f, "cmdReports_Click")
                      Dim shown = CType(My.Forms.frmRetailSaleReport.gridView.DataSource, DataTable)
                      report.AddRange(shown.Rows.Cast(Of DataRow).Select(Function(row) String.Join(" ", row.ItemArray)))
                      Click(f, "cmdTransfer_Click")
                      Dim transfer = My.Forms.frmRetailSaleTransfer
-                     Assert.Equal(3, CType(transfer.gridView.DataSource, DataTable).Rows.Count)
+                     Assert.Equal(4, CType(transfer.gridView.DataSource, DataTable).Rows.Count)
                      Click(transfer, "cmdTransfer_Click")
                      pending = CType(transfer.gridView.DataSource, DataTable).Rows.Count
                      transfer.Close()
                      My.Forms.frmRetailSaleReport.Close()
                      f.Close()
                  End Sub)
-            Assert.Equal({"Bharat Stores Water Bottle 1L Ramesh 6 2 150", "Bharat Stores Water Jar 20L Ramesh 15 4 0", "City Hotel Water Bottle 1L Suresh 4 0 0"}, report)
+            Assert.Equal({"Anil Traders Water Jar 20L Ramesh 3 0 30", "Bharat Stores Water Bottle 1L Ramesh 6 2 150", "Bharat Stores Water Jar 20L Ramesh 15 4 0", "City Hotel Water Bottle 1L Suresh 4 0 0"}, report)
             Assert.Equal(0, pending)
-            Assert.Equal({"Y", "Y", "Y"}, Rows("select Transfer from tblRetailSale"))
+            Assert.Equal({"Y", "Y", "Y", "Y"}, Rows("select Transfer from tblRetailSale"))
             Assert.Equal({"Success", "Transfer successfully."}, Messages)
         End Sub
 
