@@ -493,9 +493,11 @@ Partial Public Class frmRetailSale
                     If Not flagPayment Then Var2 = "0.00"
                     ' T1 to T3 hold account, product and salesman, and C1 to C3 hold quantity,
                     ' returned quantity and payment.
-                    If Val(Qty) <> "0" Then getSQLResultReports("Insert into tblReports(T1,T2,T3,C1,C2,C3) values('" & Replace(cboAccountName.Text, "'", "''") & "','" & Replace(Var1, "'", "''") & "','" & Replace(SalesMan, "'", "''") & "','" & Qty & "','" & ReturnQty & "','" & Var2 & "')", False)
-                    ' The payment stays with the first product that has a row.
-                    If Val(Qty) <> "0" Then flagPayment = False
+                    If Val(Qty) <> "0" Then
+                        getSQLResultReports("Insert into tblReports(T1,T2,T3,C1,C2,C3) values('" & Replace(cboAccountName.Text, "'", "''") & "','" & Replace(Var1, "'", "''") & "','" & Replace(SalesMan, "'", "''") & "','" & Qty & "','" & ReturnQty & "','" & Var2 & "')", False)
+                        ' The payment stays with the first product that has a row.
+                        flagPayment = False
+                    End If
                 Next
             End If
         Next
