@@ -97,6 +97,7 @@ Namespace PATH.Tests
             Assert.Equal({"CLASSPATH", "PATH", "TEMP"}, Items("otherVarslistBox").OrderBy(Function(s) s))
             Dim backup = File.ReadAllText("BackupSystemVariables.txt")
             Assert.Contains("/s1" & vbLf & "/s2" & vbLf, backup)
+            Assert.Contains("/u1" & vbLf & "/u2" & vbLf & "<-- End of Userpath -->", backup)
             Assert.Contains("TEMP:/tmp", backup)
             Assert.Equal("All your variables have been backed up in the executing directory!", gui.STATUS)
         End Sub
@@ -108,6 +109,11 @@ Namespace PATH.Tests
             Assert.Equal({"/u1", "/u2"}, Items("pathBox"))
             OnUi(Sub() Click(gui, "radioButtonSystem_Click"))
             Assert.Equal({"/s1", "/s2"}, Items("pathBox"))
+            Registry.CurrentUser.OpenSubKey(UserKey, True).SetValue("PATH", "/u1;;/u2")
+            OnUi(Sub() Click(gui, "radioButtonCurrent_Click"))
+            Assert.Equal({"/u1", "/u2"}, Items("pathBox"))
+            OnUi(Sub() Field(Of ListBox)("pathBox").SelectedIndex = 1)
+            Assert.Equal("/u2", Field(Of TextBox)("modifySelTxt").Text)
         End Sub
 
         <Fact>
@@ -117,6 +123,8 @@ Namespace PATH.Tests
             OnUi(Sub() Click(gui, "radioButtonCurrent_Click"))
             Assert.Equal({"You must set the User path under variables before you can use this entry!"}, Messages)
             Assert.True(Field(Of RadioButton)("radioButtonSystem").Checked)
+            Ui("button_addPathClicked", "textBoxNewPath", "/s3")
+            Assert.Equal("/s1;/s2;/s3", SystemPath())
         End Sub
 
         <Fact>
@@ -126,12 +134,12 @@ Namespace PATH.Tests
             Assert.Equal("/s1;/s2;/s3", SystemPath())
             OnUi(Sub() Field(Of ListBox)("pathBox").SelectedIndex = 0)
             Ui("button1_Click", "modifySelTxt", "/s0")
-            Assert.Equal("/s2;/s3;/s0", SystemPath())
-            Assert.Equal({"/s2", "/s3", "/s0"}, Items("pathBox"))
+            Assert.Equal("/s0;/s2;/s3", SystemPath())
+            Assert.Equal({"/s0", "/s2", "/s3"}, Items("pathBox"))
             OnUi(Sub() Field(Of ListBox)("pathBox").SelectedIndex = 1)
             Ui("buttonDelete_Click")
-            Assert.Equal("/s2;/s0;", SystemPath())
-            Assert.Equal({"/s2", "/s0", ""}, Items("pathBox"))
+            Assert.Equal("/s0;/s3;", SystemPath())
+            Assert.Equal({"/s0", "/s3", ""}, Items("pathBox"))
         End Sub
 
         <Fact>
@@ -158,6 +166,14 @@ Namespace PATH.Tests
             Ui("buttonDeleteVariable_Click")
             Assert.Null(UserValue("JAVA_HOME"))
             Assert.Equal({"CLASSPATH", "PATH", "TEMP"}, Items("otherVarslistBox").OrderBy(Function(s) s))
+        End Sub
+
+        <Fact>
+        Public Sub DeletesTheVariableShownOnOpening()
+            Open()
+            Ui("buttonDeleteVariable_Click")
+            Assert.Equal(2, Items("otherVarslistBox").Length)
+            Assert.Equal(Registry.CurrentUser.OpenSubKey(UserKey).GetValueNames().OrderBy(Function(s) s), Items("otherVarslistBox").OrderBy(Function(s) s))
         End Sub
 
         <Fact>

@@ -38,7 +38,7 @@ namespace PathProgram
 		private System.Windows.Forms.RadioButton radioButtonSystem;
 		private System.Windows.Forms.RadioButton radioButtonCurrent;
 		private System.Windows.Forms.Label labelPathSetting; 
-		private string[]_splittedSystemPath;
+		private string[]_splittedSystemPath = new string[0];
 		private System.Windows.Forms.Button buttonDelete;
 		private System.Windows.Forms.TabPage tabPagePath;
 		private System.Windows.Forms.TabPage tabPageClassPath;
@@ -851,7 +851,7 @@ namespace PathProgram
 						Out.WriteLine(DateTime.Now.ToString());
 						Out.WriteLine("<-- User path variable (HKEY_CURRENT_USER \\ Environment\\ path) before modifications on " + DateTime.Now.ToString() + "-->");
 						String text = "";
-						foreach(string s in paths)
+						foreach(string s in Microsoft.Win32.Registry.CurrentUser.OpenSubKey("ENVIRONMENT\\").GetValue("PATH").ToString().Split(';'))
 						{
 							Out.WriteLine(s);
 							text += s + newLine;
@@ -956,7 +956,7 @@ namespace PathProgram
 		{
 			pathBox.Items.Clear();
 			Microsoft.Win32.RegistryKey mykeyLm = Microsoft.Win32.Registry.LocalMachine;
-			Microsoft.Win32.RegistryKey mykey2 = mykeyLm.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment",true);
+			Microsoft.Win32.RegistryKey mykey2 = mykeyLm.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment");
 			// ToString on a missing value throws, so callers check hasSystemPath first.
 			String alles = mykey2.GetValue("Path").ToString();
 			char [] delim = {';'};
@@ -984,7 +984,7 @@ namespace PathProgram
 		public void deleteSystemPathString(String entryToDelete) // clear listbox, remove the selected item from textfields, add text back to sys var
 		{
 			String deleteLess = ""; // string used to insert new s 
-			foreach(String s in pathBox.Items)
+			foreach(String s in this._splittedSystemPath)
 			{
 				if(s != entryToDelete && s != null && s != "")
 				{
@@ -1017,12 +1017,12 @@ namespace PathProgram
 		private void setSystemPath(String newPath) // set the path into local machine s
 		{
 			String oldTxt = ""; // variable for the already added s
-			foreach(String s in pathBox.Items) // add current s to oldText
+			foreach(String s in this._splittedSystemPath) // add current s to oldText
 			{
 				if(s != null && s != "")
 					oldTxt += s.ToString() + ";";
 			}
-			// Joins the non-empty listed entries with ';' and appends the new one, so "A" and "B"
+			// Joins the non-empty stored system entries with ';' and appends the new one, so "A" and "B"
 			// plus "C" give "A;B;C". An empty new text leaves a trailing ';'.
 			oldTxt += newPath; // add new path element 
 			Microsoft.Win32.RegistryKey mykeyLm = Microsoft.Win32.Registry.LocalMachine;
@@ -1051,18 +1051,16 @@ namespace PathProgram
 			// SelectedIndex is -1 when nothing is selected.
 			if(this.pathBox.SelectedIndex != - 1) // -1: no item previously selected 
 			{
-				String selectedItem = pathBox.Items[this.pathBox.SelectedIndex].ToString();
 				String itemsLeft = "";
-				foreach(String s in pathBox.Items) // add the items not selected to the modified string
+				for(int i = 0; i < this._splittedSystemPath.Length; i++) // add the stored entries, with the modified one in place of the selected one
 				{
-					if(s != selectedItem && s != "" && s != null)
+					String s = (i == this.pathBox.SelectedIndex) ? modified : this._splittedSystemPath[i];
+					if(s != "" && s != null)
 						itemsLeft += s + ";";
 				}
-				// Rebuilds the value from every listed entry except those equal to the selected
-				// text, then appends the new text at the end. Entries A, B, C with B changed to X
-				// become "A;C;X", so the edited entry moves last. A duplicate of the selected text
-				// is dropped as well.
-				itemsLeft += modified; // add modified element at the end
+				// Rebuilds the value from every stored entry, putting the new text in place of the
+				// selected entry. Entries A, B, C with B changed to X become "A;X;C".
+				itemsLeft = itemsLeft.TrimEnd(';'); // drop the trailing separator
 				Microsoft.Win32.RegistryKey mykeyLm = Microsoft.Win32.Registry.LocalMachine;
 				Microsoft.Win32.RegistryKey mykey2 = mykeyLm.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment",true);
 
@@ -1170,16 +1168,15 @@ namespace PathProgram
 		{
 			if(this.pathBox.SelectedIndex != - 1) // -1: no item selected 
 			{
-				String selectedItem = pathBox.Items[this.pathBox.SelectedIndex].ToString();
 				String itemsLeft = "";
-				foreach(String s in pathBox.Items) // add all items not highlighted to modified string
+				for(int i = 0; i < pathBox.Items.Count; i++) // add all items, the modified one in place of the highlighted one
 				{
-					if(s != selectedItem && s != null && s != "")
+					String s = (i == this.pathBox.SelectedIndex) ? modified : pathBox.Items[i].ToString();
+					if(s != null && s != "")
 						itemsLeft += s + ";";
 				}
-				// Same rebuild as the system path. The edited entry moves to the end, and all
-				// entries equal to the selected one are removed.
-				itemsLeft += modified; // add the modified string
+				// Same rebuild as the system path: the new text takes the selected entry's place.
+				itemsLeft = itemsLeft.TrimEnd(';'); // drop the trailing separator
 				Microsoft.Win32.RegistryKey mykey = Microsoft.Win32.Registry.CurrentUser;
 				mykey = mykey.OpenSubKey("ENVIRONMENT\\",true);
 				try
@@ -1293,16 +1290,14 @@ namespace PathProgram
 		{
 			if(this.classPath.SelectedIndex != - 1) // -1: no item selected 
 			{
-				String selectedItem = classPath.Items[this.classPath.SelectedIndex].ToString();
 				String itemsLeft = "";
-				foreach(String s in classPath.Items) // get all the items NOT being modified - add them to string concatenated with ;
+				for(int i = 0; i < classPath.Items.Count; i++) // get all the items, the modified one in place of the selected one - add them to string concatenated with ;
 				{
-					if(s != selectedItem)
-						itemsLeft += s + ";";
+					itemsLeft += ((i == this.classPath.SelectedIndex) ? modified : classPath.Items[i].ToString()) + ";";
 				}
-				// Unlike the path versions, empty entries are not filtered here. The result is all
-				// other listed items plus ';' plus the modified one.
-				itemsLeft += modified; // add modified item - NOW there is an updated classpath 
+				// Unlike the path versions, empty entries are not filtered here. The new text takes
+				// the selected entry's place.
+				itemsLeft = itemsLeft.TrimEnd(';'); // NOW there is an updated classpath 
 				Microsoft.Win32.RegistryKey regKey = Microsoft.Win32.Registry.CurrentUser;
 				regKey = regKey.OpenSubKey("ENVIRONMENT\\",true);
 				try
@@ -1421,7 +1416,7 @@ namespace PathProgram
 		private bool hasSystemPath() // check if system path has been defined
 		{
 			Microsoft.Win32.RegistryKey mykeyLm = Microsoft.Win32.Registry.LocalMachine;
-			Microsoft.Win32.RegistryKey mykey2 = mykeyLm.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment",true);
+			Microsoft.Win32.RegistryKey mykey2 = mykeyLm.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment");
 			object alles = mykey2.GetValue("Path");
 			return alles != null;	
 		}
@@ -1502,10 +1497,9 @@ namespace PathProgram
 			{
 				try
 				{
-					// The list index is used directly as an index into splitted. getPath leaves
-					// empty pieces out of the list but keeps them in splitted, so the two line up
-					// only while the stored value has no empty pieces.
-					modifySelTxt.Text = splitted[this.pathBox.SelectedIndex]; // get the min textfield to contain what has been selected
+					// The selected list item is used directly. getPath leaves empty pieces out of
+					// the list but keeps them in splitted, so splitted is not indexed here.
+					modifySelTxt.Text = Convert.ToString(this.pathBox.SelectedItem); // get the min textfield to contain what has been selected
 					STATUS = "Modify item ?";
 					editCurrent = PathGui.editEnum.PATH.ToString(); // tell program its about PATH thats been changed
 				}
@@ -1541,7 +1535,7 @@ namespace PathProgram
 			this.modifySelTxt.Enabled = true;
 			this.groupBox1.Enabled = true;
 			editCurrent = PathGui.editEnum.CLASSPATH.ToString(); // change editCurrentvariable to be used for setting classpath 
-			modifySelTxt.Text = splittedClass[this.classPath.SelectedIndex]; // set the value to be edited into modify textfield
+			modifySelTxt.Text = Convert.ToString(this.classPath.SelectedItem); // set the value to be edited into modify textfield
 			STATUS = "Modify item ?";
 		}
 
@@ -1696,6 +1690,7 @@ namespace PathProgram
 		private void buttonDeleteVariable_Click(object sender, System.EventArgs e) // click add the the "Delete variable" button...
 		{
 			this.Cursor = Cursors.WaitCursor;
+			editCurrent = PathGui.editEnum.VARIABLES.ToString(); // needed for refreshing other variables in getVariables
 			deleteVariable(keyListBox.SelectedItem.ToString(), this.newVarValueTxt.Text); // remember, val is just used for error
 		}
 
