@@ -73,8 +73,8 @@ Partial Module ModFunction
                     If Val(str) >= Val(CurrQty) Then str1 = "Y" Else str1 = "N"
                     If CompanyNature = "FMCG Wholesale / Distributor" Then
                         ' Only the wholesale nature converts to cases, and a zero quantity skips
-                        ' the conversion.
-                        If Not Val(CurrQty) = "0" Then CurrentQtyCase()
+                        ' the conversion and stores zero case figures.
+                        If Not Val(CurrQty) = "0" Then CurrentQtyCase() Else CurrQtyCB = "0.0" : CurrQtyCase = "0"
                     Else
                         ' Other natures store the summed SalesScheme1 quantity, to three decimals,
                         ' as the case figure.
@@ -242,7 +242,7 @@ Partial Module ModFunction
             Var2 = "0.00"
         Else
             Var1 = "0.00"
-            Var2 = Val(Var5)
+            Var2 = -Val(Var5)
         End If
     End Sub
     ''' <summary>
@@ -257,11 +257,11 @@ Partial Module ModFunction
         mytable = getSQLResult("select Sum(Interest) from tblCashBook where AcGroup='Sundry Debtors' ", False)
         Var5 = Format(Val(Var5) + Val(mytable.Rows(0).Item(0).ToString), "0.00")
         If Val(Var5) > 0 Then
-            Var1 = Val(Var5)
-            Var2 = "0.00"
-        Else
             Var1 = "0.00"
             Var2 = Val(Var5)
+        Else
+            Var1 = -Val(Var5)
+            Var2 = "0.00"
         End If
     End Sub
     Public Sub CapitalAccount()
