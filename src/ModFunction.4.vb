@@ -29,7 +29,7 @@ Partial Module ModFunction
         Var3 = Format(CDec(Val(Var3) + Val((mytable.Rows.Item(0).Item(0).ToString))), "0.00")
         'Sales
         mytable = getSQLResult("select Sum(VatAmt) from tblSalesMaster ", False)
-        Var4 = Format(CDec(Val(ODr) + Val(Var2) + Val((mytable.Rows.Item(0).Item(0).ToString))), "0.00")
+        Var4 = Format(CDec(Val(OCr) + Val(Var2) + Val((mytable.Rows.Item(0).Item(0).ToString))), "0.00")
         'DebitNote
         mytable = getSQLResult("select Sum(VatAmt) from tblDebitNoteMaster ", False)
         Var4 = Format(CDec(Val(Var4) + Val((mytable.Rows.Item(0).Item(0).ToString))), "0.00")
