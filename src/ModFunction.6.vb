@@ -640,8 +640,8 @@ Partial Module ModFunction
 
             getSQLResult1("Alter Table tblProductControl Add Cess2 Varchar(50),C1 Varchar(50),C2 Varchar(50),C3 Varchar(50),C4 Varchar(50),C5 Varchar(50),C6 Varchar(50),C7 Varchar(50),C8 Varchar(50),C9 Varchar(50),C10 Varchar(50) ", False)
             getSQLResult1("Update tblProductControl set Cess2='Cess Rs.',C1='C1',C2='C2',C3='C3',C4='C4',C5='C5',C6='C6',C7='C7',C8='C8',C9='C9',C10='C10'  where Desc='Text' ", False)
-            getSQLResult1("Update tblProductControl set Cess2='False',C1='False',C2='False',C3='False',C4='False',C5='False',C6='False',C7='False',C8='False',C9='False',C10='CFalse'  where Desc='Show' ", False)
-            getSQLResult1("Update tblProductControl set Cess2='False',C1='False',C2='False',C3='False',C4='False',C5='False',C6='False',C7='False',C8='False',C9='False',C10='CFalse'   where Desc='Stop' ", False)
+            getSQLResult1("Update tblProductControl set Cess2='False',C1='False',C2='False',C3='False',C4='False',C5='False',C6='False',C7='False',C8='False',C9='False',C10='False'  where Desc='Show' ", False)
+            getSQLResult1("Update tblProductControl set Cess2='False',C1='False',C2='False',C3='False',C4='False',C5='False',C6='False',C7='False',C8='False',C9='False',C10='False'   where Desc='Stop' ", False)
 
             getSQLResult1("Alter Table tblSalesControl Add Cess Varchar(50)", False)
             getSQLResult1("Update tblSalesControl set Cess='Cess' where Desc='Text' ", False)
@@ -1639,7 +1639,7 @@ Partial Module ModFunction
                 Version = "18.061"
                 getSQLResult("ALTER TABLE tblStockMaster ADD Groupp Varchar(50) ", False)
                 getSQLResult("Update tblStockMaster set Groupp=''", False)
-                mytable = getSQLResult("Select ProductId, Groupp from tblStockMaster order by ProductId", False)
+                mytable = getSQLResult("Select ProductId, Groupp from tblProductMaster order by ProductId", False)
                 For i = 0 To mytable.Rows.Count - 1
                     Var1 = mytable.Rows(i).Item(0).ToString
                     Var2 = mytable.Rows(i).Item(1).ToString
