@@ -382,10 +382,12 @@ Partial Module ModFunction
             dbSqlAdapter.Fill(dbDataTable)
             Return dbDataTable
         Catch ex As Exception
-            ' Only the duplicate-key error is reported here. Every other failure is silent and
-            ' returns Nothing, so a failed import statement leaves no trace for the user.
+            ' The duplicate-key error gets a short message. Every other failure shows its own
+            ' message and returns Nothing.
             If ex.Message = "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship. Change the data in the field or fields that contain duplicate data, remove the index, or redefine the index to permit duplicate entries and try again." Then
                 MsgBox("Name is already exits.")
+            Else
+                MsgBox(ex.Message)
             End If
         End Try
     End Function
