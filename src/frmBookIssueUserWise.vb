@@ -59,7 +59,12 @@ Public Class frmBookIssueUserWise
                     loadUser("select * from tblAdmission where Id='" & Replace(txtUserNo.Text, "'", "''") & "'")
                 Else
                     ' Digits only get the category letter plus seven-digit zero padding, so "123"
-                    ' becomes "A0000123"; text that is not a number stops the conversion.
+                    ' becomes "A0000123"; text that is not a number is reported unregistered.
+                    If Not IsNumeric(txtUserNo.Text) Then
+                        MsgBox("This User is not registered.")
+                        txtUserNo.Focus()
+                        Exit Sub
+                    End If
                     txtUserNo.Text = "A" & Format(CInt(txtUserNo.Text), "0000000")
                     loadUser("select * from tblAdmission where Id='" & Replace(txtUserNo.Text, "'", "''") & "'")
                 End If
@@ -68,6 +73,11 @@ Public Class frmBookIssueUserWise
                     'Id= Members Id
                     loadEmployeeUser("select * from tblEmployee where Id='" & Replace(txtUserNo.Text, "'", "''") & "'")
                 Else
+                    If Not IsNumeric(txtUserNo.Text) Then
+                        MsgBox("This User is not registered.")
+                        txtUserNo.Focus()
+                        Exit Sub
+                    End If
                     txtUserNo.Text = "E" & Format(CInt(txtUserNo.Text), "0000000")
                     loadEmployeeUser("select * from tblEmployee where Id='" & Replace(txtUserNo.Text, "'", "''") & "'")
                 End If

@@ -49,9 +49,11 @@ Namespace PATH.Tests
                      Press(screen, "txtUserNo_KeyDown", Keys.Enter)
                      Assert.Equal("E0000007", screen.txtUserNo.Text)
                      Assert.Equal("0", screen.Items.Text)
+                     screen.txtUserNo.Text = "x7"
+                     Press(screen, "txtUserNo_KeyDown", Keys.Enter)
                      screen.Close()
                  End Sub)
-            Assert.Equal({"This User is not registered."}, Messages)
+            Assert.Equal({"This User is not registered.", "This User is not registered."}, Messages)
         End Sub
 
         <Fact>
