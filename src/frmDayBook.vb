@@ -51,8 +51,8 @@ Public Class frmDayBook
             Dim Against, Total, Station As String
 
             ' Both ends of the range are inclusive, and the picker values go into the # # literals
-            ' in their default string form.
-            strQuery = "Select EntryNo,Dated,AdmNo,Name,Session1,Against,Total,Branch from tblFeeBook where Dated >= # " & DtpDate1.Value & " #  and Dated <= # " & dtpDate2.Value & " # "
+            ' in month-first invariant form.
+            strQuery = "Select EntryNo,Dated,AdmNo,Name,Session1,Against,Total,Branch from tblFeeBook where Dated >= # " & DtpDate1.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  and Dated <= # " & dtpDate2.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " # "
             mytable2 = Nothing
             mytable2 = getSQLResult(strQuery, False)
             Dim count1 As Integer = mytable2.Rows.Count

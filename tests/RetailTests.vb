@@ -233,7 +233,14 @@ Namespace PATH.Tests
                      Dim f = Open(Of frmDayBook)(Function(m) m.mnuDayBook)
                      f.DtpDate1.Value = New Date(2011, 7, 1)
                      f.dtpDate2.Value = New Date(2011, 7, 1)
-                     Click(f, "cmdClick_Click")
+                     ' On a day-first machine the range still goes to the database month first.
+                     Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                     Try
+                         Click(f, "cmdClick_Click")
+                     Finally
+                         Threading.Thread.CurrentThread.CurrentCulture = culture
+                     End Try
                      Assert.Equal(2, CType(f.gridRegister.DataSource, DataTable).Rows.Count)
                      Assert.Equal("5750.00 0.00 5750.00  Dr", String.Join(" ", f.LnkPaybleAmount.Text, f.LnkPaidAmount.Text, f.LnkBalance.Text))
                      f.Close()

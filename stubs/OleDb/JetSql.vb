@@ -40,7 +40,7 @@ Namespace System.Data.OleDb
                                               Case "["c
                                                   Return text
                                               Case "#"c
-                                                  Dim value = ParseDate(text.Trim("#"c, " "c))
+                                                  Dim value = ParseDate(text.Trim("#"c, " "c), CultureInfo.InvariantCulture)
                                                   If value Is Nothing Then Throw New DataException("Syntax error in date in query expression '" & text & "'.")
                                                   Return "'" & value & "'"
                                               Case "?"c, "@"c
@@ -62,11 +62,12 @@ Namespace System.Data.OleDb
 
         ''' <summary>
         ''' Text as a date in the stored form, read as the program writes it (the current
-        ''' culture), else day first (15/12/2026); Nothing when it is no date.
+        ''' culture; a #date# literal month first, as Jet reads it), else day first (15/12/2026);
+        ''' Nothing when it is no date.
         ''' </summary>
-        Friend Shared Function ParseDate(ByVal text As String) As String
+        Friend Shared Function ParseDate(ByVal text As String, Optional ByVal readFirst As CultureInfo = Nothing) As String
             Dim value As Date
-            For Each culture In {CultureInfo.CurrentCulture, DayFirst}
+            For Each culture In {If(readFirst, CultureInfo.CurrentCulture), DayFirst}
                 If Date.TryParse(text, culture, DateTimeStyles.None, value) Then Return value.ToString(StoredDate, CultureInfo.InvariantCulture)
             Next
             Return Nothing
