@@ -31,6 +31,7 @@ Public Class frmDayWiseSales
         Dim DaysT As Integer
         Dim ua As Integer
         Dim n As Integer
+        Dim j As Decimal
         Try
             d1 = DtpDate1.Value
             d = dtpDate2.Value
@@ -44,15 +45,19 @@ Public Class frmDayWiseSales
                 ' dtp1.Text, in its dd-MMM-yy format, is the date literal sent to the query.
                 strQuery = "select Sum(LessAmt) from tblSalesMaster where Dated = # " & dtp1.Text & " #  Union All select LessAmt from tblSalesMaster3 where Dated = # " & dtp1.Text & " # "
                 mytable = getSQLResult(strQuery, False)
-                ' Only the first row, the tblSalesMaster sum, is read; Val turns an empty sum into
-                ' 0.
-                lblProfit.Text = Format(CDec(Val(mytable.Rows(0).Item(0).ToString)), "0.00")
+                ' Every row, the tblSalesMaster sum and the tblSalesMaster3 amounts, is added; Val
+                ' turns an empty sum into 0.
+                Dim lessAmt As Decimal = 0
+                For k As Integer = 0 To mytable.Rows.Count - 1
+                    lessAmt = lessAmt + CDec(Val(mytable.Rows(k).Item(0).ToString))
+                Next
+                lblProfit.Text = Format(lessAmt, "0.00")
                 strQuery = "select PayableAmount from tblSalesMaster where Dated = # " & dtp1.Text & " #  Union All  select PayableAmount from tblSalesMaster3 where Dated = # " & dtp1.Text & " # "
                 mytable = getSQLResult(strQuery, False)
                 j = 0
                 For i = 0 To mytable.Rows.Count - 1
-                    ' CInt rounds each amount before adding, so 10.50 + 10.50 gives 20.
-                    j = j + CInt(mytable.Rows(i).Item("PayableAmount").ToString)
+                    ' CDec keeps each amount's fractional part, so 10.50 + 10.50 gives 21.
+                    j = j + CDec(mytable.Rows(i).Item("PayableAmount").ToString)
                 Next
                 lblPayble.Text = j
                 lblPayble.Text = Format(CDec(lblPayble.Text), "0.00")
@@ -63,7 +68,7 @@ Public Class frmDayWiseSales
                 End If
             Next
         Catch ee As Exception
-            MsgBox(ee.Message)
+            Throw
         End Try
 
     End Sub

@@ -256,8 +256,8 @@ Namespace PATH.Tests
                      f.dtpDate2.Value = New Date(2011, 5, 3)
                      Click(f, "cmdGo_Click")
                      Dim days = CType(f.gridRegister.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(row) CDate(row(0)).ToString("dd-MM") & " " & row(1) & " " & row(2))
-                     Assert.Equal({"02-05 50 2200", "03-05 20 450"}, days)
-                     Assert.Equal("70.00 2650.00", f.lblProfit.Text & " " & f.lblPayble.Text)
+                     Assert.Equal({"02-05 60 2200", "03-05 20 450"}, days)
+                     Assert.Equal("80.00 2650.00", f.lblProfit.Text & " " & f.lblPayble.Text)
                      f.Close()
                  End Sub)
         End Sub
