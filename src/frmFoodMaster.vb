@@ -342,7 +342,7 @@ Public Class frmFoodMaster
         nonNumberEntered = False
         If e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9 Then
             If e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9 Then
-                If e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
                 End If
             End If
@@ -372,7 +372,7 @@ Public Class frmFoodMaster
         nonNumberEntered = False
         If e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9 Then
             If e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9 Then
-                If e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
                 End If
             End If
@@ -403,7 +403,7 @@ Public Class frmFoodMaster
         nonNumberEntered = False
         If e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9 Then
             If e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9 Then
-                If e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
                 End If
             End If
@@ -414,7 +414,9 @@ Public Class frmFoodMaster
             Else
                 txtVat.Text = "0.00"
             End If
-            CmdSubmit_Click(Me, e)
+            If cmdSubmit.Enabled = True Then
+                CmdSubmit_Click(Me, e)
+            End If
         ElseIf e.KeyCode = Keys.Up Then
             If txtVat.Text <> "" Then
                 txtVat.Text = Format(CDec(txtVat.Text), "0.00")
