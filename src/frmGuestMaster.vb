@@ -484,7 +484,10 @@ Public Class frmGuestMaster
         dbSqlCommand.Parameters.AddWithValue("@CustomerNo", txtCusNo.Text)
         Dim dbDataReader As OleDbDataReader = dbSqlCommand.ExecuteReader()
 
-        dbDataReader.Read()
+        If Not dbDataReader.Read() OrElse dbDataReader.IsDBNull(0) Then
+            dbDataReader.Close()
+            Exit Sub
+        End If
         Dim MyByte() As Byte
         ' Calling GetBytes with no buffer returns the field's length in bytes, which is then used
         ' to size the array.
@@ -493,6 +496,7 @@ Public Class frmGuestMaster
         ' field. For a 5,000-byte image the array is 0..5000, and the last byte is left zero.
         ReDim MyByte(CInt(MyBLOB))
         dbDataReader.GetBytes(0, 0, MyByte, 0, CInt(MyBLOB))
+        dbDataReader.Close()
 
         Dim Mystream As New MemoryStream(MyByte)
         Dim Mybit As New Bitmap(Mystream)
@@ -515,12 +519,16 @@ Public Class frmGuestMaster
         dbSqlCommand.Parameters.AddWithValue("@CustomerNo", txtCusNo.Text)
 
         Dim dbDataReader As OleDbDataReader = dbSqlCommand.ExecuteReader()
-        dbDataReader.Read()
+        If Not dbDataReader.Read() OrElse dbDataReader.IsDBNull(0) Then
+            dbDataReader.Close()
+            Exit Sub
+        End If
 
         Dim MyByte() As Byte
         Dim MyBLOB As Long = dbDataReader.GetBytes(0, 0, Nothing, 0, 0)
         ReDim MyByte(CInt(MyBLOB))
         dbDataReader.GetBytes(0, 0, MyByte, 0, CInt(MyBLOB))
+        dbDataReader.Close()
 
         Dim Mystream As New MemoryStream(MyByte)
         Dim Mybit As New Bitmap(Mystream)
@@ -551,13 +559,16 @@ Public Class frmGuestMaster
             ' zero-length array.
             Dim b(fileinfo.Length - 1) As Byte
 
-            Debug.WriteLine(filestream.Read(b, 0, fileinfo.Length))
+            filestream.Read(b, 0, fileinfo.Length)
             filestream.Close()
             Dim ascii As New System.Text.ASCIIEncoding()
             Dim ss As String = ascii.GetString(b)
             dbSqlCommand.Parameters("@Logo").Value = b
-            dbSqlCommand.ExecuteNonQuery()
-            MsgBox("Update Successfully.")
+            If dbSqlCommand.ExecuteNonQuery() = 0 Then
+                MsgBox("Submit the record before adding an image.")
+            Else
+                MsgBox("Update Successfully.")
+            End If
         End If
     End Sub
 
@@ -577,13 +588,16 @@ Public Class frmGuestMaster
             Dim filestream As New FileStream(OpenFileDialog1.FileName, FileMode.Open)
             Dim b(fileinfo.Length - 1) As Byte
 
-            Debug.WriteLine(filestream.Read(b, 0, fileinfo.Length))
+            filestream.Read(b, 0, fileinfo.Length)
             filestream.Close()
             Dim ascii As New System.Text.ASCIIEncoding()
             Dim ss As String = ascii.GetString(b)
             dbSqlCommand.Parameters("@Logo").Value = b
-            dbSqlCommand.ExecuteNonQuery()
-            MsgBox("Update Successfully.")
+            If dbSqlCommand.ExecuteNonQuery() = 0 Then
+                MsgBox("Submit the record before adding an image.")
+            Else
+                MsgBox("Update Successfully.")
+            End If
         End If
     End Sub
 
@@ -603,13 +617,16 @@ Public Class frmGuestMaster
             Dim filestream As New FileStream(OpenFileDialog1.FileName, FileMode.Open)
             Dim b(fileinfo.Length - 1) As Byte
 
-            Debug.WriteLine(filestream.Read(b, 0, fileinfo.Length))
+            filestream.Read(b, 0, fileinfo.Length)
             filestream.Close()
             Dim ascii As New System.Text.ASCIIEncoding()
             Dim ss As String = ascii.GetString(b)
             dbSqlCommand.Parameters("@Logo").Value = b
-            dbSqlCommand.ExecuteNonQuery()
-            MsgBox("Update Successfully.")
+            If dbSqlCommand.ExecuteNonQuery() = 0 Then
+                MsgBox("Submit the record before adding an image.")
+            Else
+                MsgBox("Update Successfully.")
+            End If
         End If
     End Sub
 
@@ -623,12 +640,16 @@ Public Class frmGuestMaster
         dbSqlCommand.Parameters.AddWithValue("@CustomerNo", txtCusNo.Text)
 
         Dim dbDataReader As OleDbDataReader = dbSqlCommand.ExecuteReader()
-        dbDataReader.Read()
+        If Not dbDataReader.Read() OrElse dbDataReader.IsDBNull(0) Then
+            dbDataReader.Close()
+            Exit Sub
+        End If
 
         Dim MyByte() As Byte
         Dim MyBLOB As Long = dbDataReader.GetBytes(0, 0, Nothing, 0, 0)
         ReDim MyByte(CInt(MyBLOB))
         dbDataReader.GetBytes(0, 0, MyByte, 0, CInt(MyBLOB))
+        dbDataReader.Close()
 
         Dim Mystream As New MemoryStream(MyByte)
         Dim Mybit As New Bitmap(Mystream)

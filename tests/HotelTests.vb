@@ -238,7 +238,11 @@ Namespace PATH.Tests
                      Click(f, "CmdSubmit_Click")
                      Click(f, "CmdNew_Click")
                      f.txtName.Text = "Vikram Das"
+                     ' A photo picked before the guest is submitted is not kept, and there is none to show.
+                     PickPicture(f, f.OpenFileDialog1, "cmdPhoto_Click")
                      Click(f, "CmdSubmit_Click")
+                     Click(f, "cmdDisplay_Click")
+                     Assert.Null(f.PictureBox1.Image)
                      For Each shown In {({"cmdPhoto_Click", "cmdDisplay_Click", f.PictureBox1}), ({"cmdIdProff1_Click", "cmdDisplay1_Click", f.PictureBox1}), ({"cmdIdProff2_Click", "cmdDisplay2_Click", f.PictureBox11})}
                          shown(2).Image = Nothing
                          PickPicture(f, f.OpenFileDialog1, shown(0))
@@ -248,7 +252,7 @@ Namespace PATH.Tests
                      Assert.Equal({"Asha Rao", "Vikram Das", "Asha Rao"}, BrowseAndDelete(f, f.txtName))
                  End Sub)
             Assert.Equal({CObj("Nagpur")}, Column("tblCusId", "City1"))
-            Assert.Equal(Enumerable.Repeat("Update Successfully.", 3).Concat({"Do you want to delete the record ?"}), Messages)
+            Assert.Equal({"Submit the record before adding an image."}.Concat(Enumerable.Repeat("Update Successfully.", 3)).Concat({"Do you want to delete the record ?"}), Messages)
         End Sub
 
         <Fact>

@@ -137,6 +137,14 @@ Namespace System.Data.OleDb
         Public Function GetBytes(ByVal ordinal As Integer, ByVal dataIndex As Long, ByVal buffer As Byte(), ByVal bufferIndex As Integer, ByVal length As Integer) As Long
             Return rows.GetBytes(ordinal, dataIndex, buffer, bufferIndex, length)
         End Function
+
+        Public Function IsDBNull(ByVal ordinal As Integer) As Boolean
+            Return rows.IsDBNull(ordinal)
+        End Function
+
+        Public Sub Close()
+            rows.Close()
+        End Sub
     End Class
 
     Friend Class OleDbDataAdapter
