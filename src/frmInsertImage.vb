@@ -73,7 +73,7 @@ Public Class frmInsertImage
                 IO.FileMode.Open)
 
             Dim myData(0 To myFile.Length - 1) As Byte
-            Debug.WriteLine(stream.Read(myData, 0, myFile.Length))
+            stream.Read(myData, 0, myFile.Length)
             stream.Close()
 
             Dim enc As New System.Text.ASCIIEncoding
@@ -132,12 +132,16 @@ Public Class frmInsertImage
 
 
         myReader = dbSqlCommand.ExecuteReader()
-        myReader.Read()
+        If Not myReader.Read() Then
+            myReader.Close()
+            Exit Sub
+        End If
 
         ' Passing Nothing as the buffer returns the field's total length.
         bytesRead = myReader.GetBytes(0, 0, Nothing, 0, 0)
         ReDim binaryData(0 To bytesRead)
         myReader.GetBytes(0, 0, binaryData, 0, bytesRead)
+        myReader.Close()
 
 
         myStream = New System.IO.MemoryStream(binaryData)
@@ -150,9 +154,13 @@ Public Class frmInsertImage
     End Sub
 
     Private Sub cmdInsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInsert.Click
-        Insert()
-        ' Reached only when Insert returns without an exception.
-        lblMsg.Text = "Insert Successfully"
+        Try
+            Insert()
+            ' Reached only when Insert returns without an exception.
+            lblMsg.Text = "Insert Successfully"
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
 
