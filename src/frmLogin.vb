@@ -82,6 +82,7 @@ Public  Class frmLogin
                 dt.Dispose()
 
             Else
+                ClearLoadedUser()
                 If txtUserCode.Text <> "" Then
                     txtUserIdOriginal.Text = ""
                     txtUserNameOriginal.Text = ""
@@ -92,9 +93,17 @@ Public  Class frmLogin
             End If
 
         Catch
-
+            ClearLoadedUser()
             MsgBox(Err.Description)
         End Try
+    End Sub
+    Private Sub ClearLoadedUser()
+        txtUserIdOriginal.Text = ""
+        txtUserNameOriginal.Text = ""
+        txtUserCategory.Text = ""
+        txtPasswordOriginal.Text = ""
+        txtAnotherPassword.Text = ""
+        txtHints.Text = ""
     End Sub
     Private Sub loadindividualLastUser(ByVal strsql As String)
         Try

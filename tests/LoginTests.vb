@@ -50,6 +50,7 @@ Namespace PATH.Tests
         <Fact>
         Public Sub WrongPasswordIsRefused()
             Dim start = StartBehindLicence()
+            Exec(start, "update tblCategoryType set LastUserId = '7'")
             Dim password As String = Nothing
             OnUi(Sub()
                      Dim login = LoginAs("admin")
@@ -57,8 +58,15 @@ Namespace PATH.Tests
                      Press(login, "txtPassword_KeyDown1", Keys.Enter)
                      password = login.txtPassword.Text
                      login.Close()
+                     ' The last user's password, loaded at the start, does not let an unknown name in.
+                     MdiShow = True
+                     login = LoginAs("nobody")
+                     login.txtPassword.Text = "secret"
+                     Press(login, "txtPassword_KeyDown1", Keys.Enter)
+                     MdiShow = False
+                     login.Close()
                  End Sub)
-            Assert.Equal({"Invalid Password"}, Messages)
+            Assert.Equal({"Invalid Password", "Invalid Usercode", "Invalid User Name", "Invalid Password"}, Messages)
             Assert.Equal("", password)
             Assert.Empty(Query(start, "select * from tblUserLog"))
         End Sub
