@@ -235,7 +235,9 @@ Partial Public Class frmRetailSale
             cboSalesMan.Focus()
         End If
     End Sub
+    Private saveValidated As Boolean
     Private Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        saveValidated = False
         ' Values are formatted before validation, so the checks below see the formatted text.
         txtformat()
         If cboAccountName.Text = "" Then
@@ -270,6 +272,7 @@ Partial Public Class frmRetailSale
                 Exit Sub
             End If
         End If
+        saveValidated = True
         Save()
     End Sub
     Private Sub SMS()
@@ -450,7 +453,7 @@ Partial Public Class frmRetailSale
             If (My.Forms.MDIForm.chkFastTrack.Checked) Then
                 ' In fast-track mode Enter saves and then starts the next entry at once.
                 CmdSave_Click(Me, e)
-                CmdNew_Click(Me, e)
+                If saveValidated Then CmdNew_Click(Me, e)
             Else
                 txtRemarks.Focus()
             End If

@@ -103,12 +103,17 @@ Namespace PATH.Tests
                          f.txtPayment.Text = "60"
                          Press(f, "txtPayment_KeyDown", Keys.Enter)
                          Assert.Equal("R0000003", f.txtEntryNo.Text)
+                         ' An entry that fails the save's checks stays on screen.
+                         f.cboAccountName.Text = ""
+                         f.txtPayment.Text = "70"
+                         Press(f, "txtPayment_KeyDown", Keys.Enter)
+                         Assert.Equal("R0000003 70.00", f.txtEntryNo.Text & " " & f.txtPayment.Text)
                      Finally
                          My.Forms.MDIForm.chkFastTrack.Checked = False
                      End Try
                      f.Close()
                  End Sub)
-            Assert.Empty(Messages)
+            Assert.Equal({"Please select Account Name"}, Messages)
             Assert.Equal({"R0000001 Bharat Stores", "R0000002 City Hotel Water Jar 20L 1 60"}, Rows("select EntryNo||' '||AccountName||coalesce(' '||nullif(ProductName1||' '||Qty1,'Water Jar 20L 10')||' '||Payment,'') from tblRetailSale order by EntryNo"))
         End Sub
 
