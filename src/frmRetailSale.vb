@@ -110,7 +110,7 @@ Partial Public Class frmRetailSale
         txtEntryNo.Text = mytable.Rows(0).Item(0).ToString
     End Sub
     Private Sub MinCode()
-        mytable = getSQLResult("Select max(EntryNo) from tblRetailSale ", False)
+        mytable = getSQLResult("Select min(EntryNo) from tblRetailSale ", False)
         txtEntryNo.Text = mytable.Rows(0).Item(0).ToString
     End Sub
 
