@@ -912,7 +912,7 @@ Partial Class frmRoomBooking1
         Me.dtpArrival.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpArrival.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpArrival.Location = New System.Drawing.Point(423, 40)
-        Me.dtpArrival.MaxDate = New Date(2022, 3, 31, 0, 0, 0, 0)
+        Me.dtpArrival.MaxDate = System.Windows.Forms.DateTimePicker.MaximumDateTime
         Me.dtpArrival.Name = "dtpArrival"
         Me.dtpArrival.Size = New System.Drawing.Size(279, 23)
         Me.dtpArrival.TabIndex = 46
