@@ -393,14 +393,15 @@ Public Class frmRoomMaster
     End Sub
 
     Private Sub txtRate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRoomCharges.KeyDown
-        ' Cleared on every key. Digits, keypad digits, Backspace and the keypad decimal key pass.
+        ' Cleared on every key. Digits, keypad digits, Backspace, the keypad decimal and the period
+        ' pass.
         ' Any other key sets the flag, and the matching KeyPress handler then drops the character.
         nonNumberEntered = False
         If Not ((e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse _
         (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9)) Then
 
             If e.KeyCode <> Keys.Back Then
-                If e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
 
                 End If
@@ -425,13 +426,19 @@ Public Class frmRoomMaster
         End If
     End Sub
 
+    Private Sub txtRoomCharges_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRoomCharges.KeyPress
+        If nonNumberEntered = True Then
+            e.Handled = True
+        End If
+    End Sub
+
     Private Sub txtExtraPersonCharges_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtExtraPersonCharges.KeyDown
         nonNumberEntered = False
         If Not ((e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse _
         (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9)) Then
 
             If e.KeyCode <> Keys.Back Then
-                If e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
 
                 End If
@@ -505,7 +512,7 @@ Public Class frmRoomMaster
         (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9)) Then
 
             If e.KeyCode <> Keys.Back Then
-                If e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
 
                 End If
@@ -552,7 +559,7 @@ Public Class frmRoomMaster
         (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9)) Then
 
             If e.KeyCode <> Keys.Back Then
-                If e.KeyCode <> Keys.Decimal Then
+                If e.KeyCode <> Keys.Decimal AndAlso e.KeyCode <> Keys.OemPeriod Then
                     nonNumberEntered = True
 
                 End If
@@ -567,7 +574,7 @@ Public Class frmRoomMaster
             End If
             ' Enter on the last field saves, so the whole form can be filled and saved from the
             ' keyboard.
-            CmdSave_Click(Me, e)
+            If cmdSave.Enabled Then CmdSave_Click(Me, e)
         ElseIf e.KeyCode = Keys.Up Then
             If txtExtraBedCharges.Text <> "" Then
                 txtExtraBedCharges.Text = Format(CDec(txtExtraBedCharges.Text), "0.00")

@@ -67,6 +67,11 @@ Namespace PATH.Tests
                      Click(f, "CmdUpdate_Click")
                      f.txtRoomCharges.Text = "1200"
                      Click(f, "CmdSave_Click")
+                     ' An edit left with Out is not saved by Enter on the last field.
+                     Click(f, "CmdUpdate_Click")
+                     f.txtRoomCharges.Text = "1300"
+                     Click(f, "cmdOut2_Click")
+                     Press(f, "txtExtraBedCharges_KeyDown", Keys.Enter)
                      Click(f, "CmdNew_Click")
                      f.cboCategory.Text = "Standard" : f.txtRoomNo.Text = "G2" : f.txtRoomCharges.Text = "800"
                      Click(f, "CmdSave_Click")
