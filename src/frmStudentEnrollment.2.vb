@@ -67,7 +67,7 @@ Partial Public Class frmStudentEnrollment
         dataAdp.Dispose()
         ds.Dispose()
         command.Dispose()
-        Return var
+        Return cboSession.Text
     End Function
 
     Private Function AutoCode() As String
@@ -109,7 +109,7 @@ Partial Public Class frmStudentEnrollment
                 txtInstituteFee.Text = "0.00"
             End If
 
-            txtName.Text = txtFirst.Text & " " & txtMiddle.Text & " " & txtSurname.Text
+            txtName.Text = Trim(txtFirst.Text & " " & txtMiddle.Text & " " & txtSurname.Text)
             txtName.Text = StrConv(txtName.Text, vbProperCase, 3)
 
             If txtName.Text = "" Then
@@ -254,7 +254,7 @@ Partial Public Class frmStudentEnrollment
 
     Private Sub FeeEntryUpdation()
         loadFee1("Select * from tblFeeStructure")
-        loadFee2("Select * from tblFeeStructure2 where session1 = '" & cboSession.Text & "'")
+        loadFee2("Select * from tblFeeStructure2 where session1 = '" & Replace(cboSession.Text, "'", "''") & "'")
 
         If isidexist("select count(AdmNo) from tblFeeStatus where AdmNo = '" & txtId.Text & "' ") = False Then
 
