@@ -124,6 +124,8 @@ Partial Public Class frmStudentEnrollment
                 txtIMarks.Text = row("IMarks").ToString
                 txtIAttempts.Text = row("IAttempts").ToString
                 txtISubject.Text = row("ISubject").ToString
+                txtQualification.Text = row("Qualification").ToString
+                txtSchool.Text = row("School").ToString
                 txtEmail.Text = row("Email").ToString
                 txtDDNo.Text = row("DDNo").ToString
                 dtpDDDate.Text = String.Format("{0:" & dtpDDDate.CustomFormat & "}", row("DDDate"))
@@ -208,6 +210,8 @@ Partial Public Class frmStudentEnrollment
         txtIMarks.Text = ""
         txtIAttempts.Text = ""
         txtISubject.Text = ""
+        txtQualification.Text = ""
+        txtSchool.Text = ""
         txtEmail.Text = ""
         txtDDNo.Text = ""
         txtDDBank.Text = ""

@@ -161,6 +161,7 @@ Namespace PATH.Tests
             OnUi(Sub()
                      Dim screen As New frmStudentEnrollment
                      screen.Show()
+                     screen.txtQualification.Text = "B.Sc"
                      screen.cboUpdate.Text = "A0000001"
                      Click(screen, "cboUpdate_SelectedIndexChanged")
                      Assert.Equal("Asha", screen.txtFirst.Text)
@@ -175,7 +176,7 @@ Namespace PATH.Tests
                      Assert.Equal(2, CType(screen.gridView.DataSource, DataTable).Rows.Count)
                      screen.Close()
                  End Sub)
-            Assert.Equal({"555"}, Query(company, "select RollNo from tblAdmission where Id = 'A0000001'"))
+            Assert.Equal({"555 "}, Query(company, "select RollNo || ' ' || Qualification from tblAdmission where Id = 'A0000001'"))
             Assert.Equal({New Byte() {1, 2, 3}}, Query(company, "select Photo from tblAdmission where Id = 'A0000001'"))
             Assert.Empty(Messages)
         End Sub
