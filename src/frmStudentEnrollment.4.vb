@@ -239,6 +239,7 @@ Partial Public Class frmStudentEnrollment
         If e.KeyCode = Keys.Enter Then
             txtCourse.Focus()
         ElseIf e.KeyCode = Keys.Up Then
+            txtLMobile.Focus()
         End If
     End Sub
     Private Sub txtCourse_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCourse.KeyDown
@@ -365,11 +366,19 @@ Partial Public Class frmStudentEnrollment
     End Sub
     Private Sub txtInstituteFee_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInstituteFee.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' An empty fee is left empty rather than formatted. Any other text goes through CDec,
-            ' which throws on text that is not a number in the current culture. For example "1500"
-            ' becomes "1500.00" and "7.5" becomes "7.50".
+            ' An empty fee is left empty rather than formatted. Any other text goes through CDec;
+            ' text that is not a number in the current culture shows a message and keeps focus
+            ' here. For example "1500" becomes "1500.00" and "7.5" becomes "7.50".
             If txtInstituteFee.Text <> "" Then
-                txtInstituteFee.Text = Format(CDec(txtInstituteFee.Text), "0.00")
+                Try
+                    txtInstituteFee.Text = Format(CDec(txtInstituteFee.Text), "0.00")
+                Catch ex As InvalidCastException
+                    MsgBox("Enter a valid fee")
+                    Exit Sub
+                Catch ex As OverflowException
+                    MsgBox("Enter a valid fee")
+                    Exit Sub
+                End Try
             End If
             txtHostelFacility.Focus()
         ElseIf e.KeyCode = Keys.Up Then
@@ -483,6 +492,10 @@ Partial Public Class frmStudentEnrollment
     ''' status message rather than a path, so Browse has to run again before another update.
     ''' </summary>
     Private Sub cmdPhotoUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPhotoUpdate.Click    'Uploding a dataset
+        If Not IO.File.Exists(Me.lblPhoto.Text) Then
+            MsgBox("Browse for a photo first")
+            Exit Sub
+        End If
         'set the Query text or sql text
         strQuery = "Update tblAdmission  set Photo= @Logo  where Id= @Id"
 
@@ -509,15 +522,15 @@ Partial Public Class frmStudentEnrollment
         ' Sizes the buffer to the whole file. A 2048-byte file gives x(0 To 2047). An empty file
         ' gives ReDim x(-1), a zero-length array.
         ReDim x(FInfo.Length - 1)
-        Debug.WriteLine(FStream.Read(x, 0, FInfo.Length))       'fill byte array with binary data
+        FStream.Read(x, 0, FInfo.Length)                        'fill byte array with binary data
         FStream.Close()                                         'close stream
         Dim y As New System.Text.ASCIIEncoding
         Dim s As String = y.GetString(x)
         'set Parameter value
         dbSqlCommand.Parameters("@Logo").Value = x
         dbSqlCommand.ExecuteNonQuery()                          'execute update statement
-        ' Overwrites the path. Pressing update again without browsing would try to open this text
-        ' as a file.
+        ' Overwrites the path. Pressing update again without browsing shows a message instead of
+        ' opening this text as a file.
         Me.lblPhoto.Text = "Insert Successfully."
     End Sub
     Private Sub txtCRoll_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCRoll.KeyDown

@@ -172,13 +172,14 @@ Namespace PATH.Tests
                      Assert.Equal("Update Successfully.", screen.lblMsg.Text)
                      screen.lblPhoto.Text = photo
                      Click(screen, "cmdPhotoUpdate_Click")
+                     Click(screen, "cmdPhotoUpdate_Click")
                      Click(screen, "cmdGrid_Click")
                      Assert.Equal(2, CType(screen.gridView.DataSource, DataTable).Rows.Count)
                      screen.Close()
                  End Sub)
             Assert.Equal({"555 "}, Query(company, "select RollNo || ' ' || Qualification from tblAdmission where Id = 'A0000001'"))
             Assert.Equal({New Byte() {1, 2, 3}}, Query(company, "select Photo from tblAdmission where Id = 'A0000001'"))
-            Assert.Empty(Messages)
+            Assert.Equal({"Browse for a photo first"}, Messages)
         End Sub
 
         <Fact>
