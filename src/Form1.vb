@@ -34,7 +34,7 @@ Public Class Form1
         Dim finfo As System.IO.FileInfo = New System.IO.FileInfo(Application.StartupPath + "\Image\" + txtFileName.Text + ".jpg")
         Dim connStr As New System.IO.FileStream(Application.StartupPath + "\Image\" + txtFileName.Text + ".jpg", IO.FileMode.Open)
         Dim bytarr(finfo.Length - 1) As Byte
-        Debug.WriteLine(connStr.Read(bytarr, 0, finfo.Length))
+        connStr.Read(bytarr, 0, finfo.Length)
         connStr.Close()
         Dim ascii As ASCIIEncoding = New ASCIIEncoding
         Dim encode As String = ascii.GetString(bytarr)
@@ -56,7 +56,7 @@ Public Class Form1
         ' VB sizes an array by its upper bound, so a 5,000-byte file gives indices 0 to 4999.
         Dim bytarr(finfo.Length - 1) As Byte
 
-        Debug.WriteLine(connStr.Read(bytarr, 0, finfo.Length))
+        connStr.Read(bytarr, 0, finfo.Length)
         connStr.Close()
 
         Dim ascii As ASCIIEncoding = New ASCIIEncoding

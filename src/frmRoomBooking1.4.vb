@@ -552,7 +552,7 @@ Partial Public Class frmRoomBooking1
         Dim r As New FileStream(Var1, FileMode.Open)
 
         oPictureContent = New Byte(numBytes - 1) {}
-        Debug.WriteLine(r.Read(oPictureContent, 0, numBytes))
+        r.Read(oPictureContent, 0, numBytes)
         r.Close()
 
         Dim ss As New System.Text.ASCIIEncoding
