@@ -92,8 +92,8 @@ Public Class frmRegister1
 
             ' A Sum with no matching rows still returns one row holding Null. Its ToString is
             ' empty and Val of that is 0, so the label shows "0.00". The totals use the pickers'
-            ' Value, while the grid query uses their dd-MMM-yy Text.
-            mytable = getSQLResult("select Sum(PayableAmount) from  tblSalesMaster where Dated >= # " & DtpDate1.Value & " #  and Dated <= # " & dtpDate2.Value & " #  " & Where, False)
+            ' Value in month-first invariant form, while the grid query uses their dd-MMM-yy Text.
+            mytable = getSQLResult("select Sum(PayableAmount) from  tblSalesMaster where Dated >= # " & DtpDate1.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  and Dated <= # " & dtpDate2.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  " & Where, False)
             If mytable.Rows.Count > 0 Then
                 lblPayable.Text = Format(CDec(Val(mytable.Rows(0).Item(0).ToString)), "0.00")
             Else
@@ -102,7 +102,7 @@ Public Class frmRegister1
             ' The second table's total is added to the figure already in the label. The "0.00"
             ' format has no group separators, so Val reads it back whole; for example "1500.50"
             ' plus 249.50 gives "1750.00".
-            mytable = getSQLResult("select Sum(PayableAmount) from  tblSalesMaster2 where Dated >= # " & DtpDate1.Value & " #  and Dated <= # " & dtpDate2.Value & " # " & Where, False)
+            mytable = getSQLResult("select Sum(PayableAmount) from  tblSalesMaster2 where Dated >= # " & DtpDate1.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  and Dated <= # " & dtpDate2.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " # " & Where, False)
             If mytable.Rows.Count > 0 Then
                 lblPayable.Text = Format(CDec(Val(lblPayable.Text) + Val(mytable.Rows(0).Item(0).ToString)), "0.00")
             End If
@@ -124,7 +124,7 @@ Public Class frmRegister1
             gridPurchase.Visible = True
             gridPurchase.BringToFront()
 
-            mytable = getSQLResult("select Sum(PayableAmount) from  tblPurchaseMaster where Dated >= # " & DtpDate1.Value & " #  and Dated <= # " & dtpDate2.Value & " #  " & Where, False)
+            mytable = getSQLResult("select Sum(PayableAmount) from  tblPurchaseMaster where Dated >= # " & DtpDate1.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  and Dated <= # " & dtpDate2.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  " & Where, False)
             If mytable.Rows.Count > 0 Then
                 lblPayable.Text = Format(CDec(Val(mytable.Rows(0).Item(0).ToString)), "0.00")
             Else
@@ -149,7 +149,7 @@ Public Class frmRegister1
             gridPurchase.Visible = True
             gridPurchase.BringToFront()
 
-            mytable = getSQLResult("select Sum(PayableAmount) from  tblCreditNoteMaster where Dated >= # " & DtpDate1.Value & " #  and Dated <= # " & dtpDate2.Value & " #  " & Where, False)
+            mytable = getSQLResult("select Sum(PayableAmount) from  tblCreditNoteMaster where Dated >= # " & DtpDate1.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  and Dated <= # " & dtpDate2.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  " & Where, False)
             If mytable.Rows.Count > 0 Then
                 lblPayable.Text = Format(CDec(Val(mytable.Rows(0).Item(0).ToString)), "0.00")
             Else
@@ -172,7 +172,7 @@ Public Class frmRegister1
             gridPurchase.Visible = True
             gridPurchase.BringToFront()
 
-            mytable = getSQLResult("select Sum(PayableAmount) from  tblDebitNoteMaster where Dated >= # " & DtpDate1.Value & " #  and Dated <= # " & dtpDate2.Value & " #  " & Where, False)
+            mytable = getSQLResult("select Sum(PayableAmount) from  tblDebitNoteMaster where Dated >= # " & DtpDate1.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  and Dated <= # " & dtpDate2.Value.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & " #  " & Where, False)
             If mytable.Rows.Count > 0 Then
                 lblPayable.Text = Format(CDec(Val(mytable.Rows(0).Item(0).ToString)), "0.00")
             Else
