@@ -36,8 +36,6 @@ Public Class Form1
         Dim bytarr(finfo.Length - 1) As Byte
         connStr.Read(bytarr, 0, finfo.Length)
         connStr.Close()
-        Dim ascii As ASCIIEncoding = New ASCIIEncoding
-        Dim encode As String = ascii.GetString(bytarr)
         dbSqlCommand.Parameters("@Logo").Value = bytarr
         dbSqlCommand.ExecuteNonQuery()
         conSoft.Close()
@@ -59,8 +57,6 @@ Public Class Form1
         connStr.Read(bytarr, 0, finfo.Length)
         connStr.Close()
 
-        Dim ascii As ASCIIEncoding = New ASCIIEncoding
-        Dim encode As String = ascii.GetString(bytarr)
 
 
         strQuery = "insert into Table1(Id,Name,Logo) values( '" & NewId & "','" & name & "', ? )"

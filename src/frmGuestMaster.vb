@@ -561,8 +561,6 @@ Public Class frmGuestMaster
 
             filestream.Read(b, 0, fileinfo.Length)
             filestream.Close()
-            Dim ascii As New System.Text.ASCIIEncoding()
-            Dim ss As String = ascii.GetString(b)
             dbSqlCommand.Parameters("@Logo").Value = b
             If dbSqlCommand.ExecuteNonQuery() = 0 Then
                 MsgBox("Submit the record before adding an image.")
@@ -590,8 +588,6 @@ Public Class frmGuestMaster
 
             filestream.Read(b, 0, fileinfo.Length)
             filestream.Close()
-            Dim ascii As New System.Text.ASCIIEncoding()
-            Dim ss As String = ascii.GetString(b)
             dbSqlCommand.Parameters("@Logo").Value = b
             If dbSqlCommand.ExecuteNonQuery() = 0 Then
                 MsgBox("Submit the record before adding an image.")
@@ -619,8 +615,6 @@ Public Class frmGuestMaster
 
             filestream.Read(b, 0, fileinfo.Length)
             filestream.Close()
-            Dim ascii As New System.Text.ASCIIEncoding()
-            Dim ss As String = ascii.GetString(b)
             dbSqlCommand.Parameters("@Logo").Value = b
             If dbSqlCommand.ExecuteNonQuery() = 0 Then
                 MsgBox("Submit the record before adding an image.")

@@ -76,8 +76,6 @@ Public Class frmInsertImage
             stream.Read(myData, 0, myFile.Length)
             stream.Close()
 
-            Dim enc As New System.Text.ASCIIEncoding
-            Dim ssImage As String = enc.GetString(myData)
 
             dbSqlCommand.Parameters("@Logo").Value = myData
 
@@ -93,7 +91,6 @@ Public Class frmInsertImage
     Private Sub InsertNew()
         Dim id As Integer = 1
         Dim name As String = "1"
-        Dim logo As String
         Dim myFile As New System.IO.FileInfo(txtPath.Text & "\" & txtFileName.Text & "\" & txtType.Text)
         Dim stream As New System.IO.FileStream(txtPath.Text & "\" & txtFileName.Text & "\" & txtType.Text, _
         System.IO.FileMode.Open)
@@ -107,8 +104,6 @@ Public Class frmInsertImage
 
         stream.Close()
 
-        Dim enc As New System.Text.ASCIIEncoding
-        logo = enc.GetString(binaryData)
 
         strQuery = "insert into Table1(Id,Name,Logo) values( '" & id & "','" & name & "', 'Array1' )"
         getSQLResult(strQuery, False)

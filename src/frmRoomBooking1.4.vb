@@ -555,9 +555,6 @@ Partial Public Class frmRoomBooking1
         r.Read(oPictureContent, 0, numBytes)
         r.Close()
 
-        Dim ss As New System.Text.ASCIIEncoding
-        Dim ss1 As String
-        ss1 = ss.GetString(oPictureContent)
         dbSqlCommand.Parameters("@Logo").Value = oPictureContent
         dbSqlCommand.ExecuteNonQuery()
 

@@ -524,8 +524,6 @@ Partial Public Class frmStudentEnrollment
         ReDim x(FInfo.Length - 1)
         FStream.Read(x, 0, FInfo.Length)                        'fill byte array with binary data
         FStream.Close()                                         'close stream
-        Dim y As New System.Text.ASCIIEncoding
-        Dim s As String = y.GetString(x)
         'set Parameter value
         dbSqlCommand.Parameters("@Logo").Value = x
         dbSqlCommand.ExecuteNonQuery()                          'execute update statement
