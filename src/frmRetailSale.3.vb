@@ -414,8 +414,9 @@ Partial Public Class frmRetailSale
             If (Var1 = "R") Then
                 loadindividual("Select * from tblRetailSale where EntryNo='" & Replace(txtSearch.Text, "'", "''") & "'")
             Else
-                ' A bare number is padded to the stored form, so "42" becomes "R0000042".
-                txtSearch.Text = "R" & Format(CDec(txtSearch.Text), "0000000")
+                ' A bare number is padded to the stored form, so "42" becomes "R0000042". Text
+                ' that is no number reads as 0 and finds no entry.
+                txtSearch.Text = "R" & Format(CDec(Val(txtSearch.Text)), "0000000")
                 loadindividual("Select * from tblRetailSale where EntryNo='" & Replace(txtSearch.Text, "'", "''") & "'")
             End If
         Else

@@ -80,6 +80,10 @@ Namespace PATH.Tests
                      f.txtSearch.Text = "1"
                      Click(f, "cmdSearch_Click")
                      Assert.Equal("R0000001 Bharat Stores 8 Station Road", String.Join(" ", f.txtEntryNo.Text, f.cboAccountName.Text, f.lblAddress.Text))
+                     ' Text that is no entry number finds nothing.
+                     f.txtSearch.Text = "abc"
+                     Click(f, "cmdSearch_Click")
+                     Assert.Equal("R0000000", f.txtSearch.Text)
                      Click(f, "cmdGrid_Click")
                      f.gridView.CurrentCell = New DataGridCell(1, 0)
                      Assert.Equal("R0000002", f.txtEntryNo.Text)
