@@ -156,7 +156,7 @@ Partial Module ModFunction
                 DrCr = " Dr"
             End If
         ElseIf Groupp = "Duties and Taxes" Then
-            CBalance = Val(Val(Val(ODr) + Val(DuesDr) + CashCr) + Val(BankDr) + Val(DN) + Val(Disc)) - Val(Val(OCr) + Val(DuesCr) + Val(CashDr) + Val(BankCr) + Val(ChequeReturnDr) + Val(BankCharges))
+            CBalance = Val(Val(OCr) + Val(DuesCr) + Val(CashCr) + Val(BankCr) + Val(ChequeReturnDr) + Val(BankCharges)) - Val(Val(Val(ODr) + Val(DuesDr) + CashDr) + Val(BankDr) + Val(DN) + Val(Disc))
             Var1 = Mid(CBalance, 1, 1)
             If Var1 = "-" Then
                 CBalance = Mid(CBalance, 2, CBalance.Length)
