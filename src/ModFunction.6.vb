@@ -789,10 +789,10 @@ Partial Module ModFunction
                 Next
                 getSQLResult("Update tblControl set Ver='17.031'", False)
             Catch
-                ' A failure only shows Err.Description, and the method carries on with the next
-                ' step. Once a later step writes its own Ver, the stored version passes this one,
-                ' so work left undone here is not retried on a later start.
+                ' A failure shows Err.Description and stops here, before any later step writes a
+                ' higher Ver, so this step runs again on the next start.
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -853,6 +853,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -873,6 +874,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -890,6 +892,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -907,6 +910,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -917,6 +921,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -928,6 +933,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
 
         End If
@@ -943,6 +949,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
         If Val(Version) < "17.040" Then
@@ -964,6 +971,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -984,6 +992,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -994,6 +1003,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1003,6 +1013,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1013,6 +1024,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1022,6 +1034,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1045,6 +1058,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1056,6 +1070,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1067,6 +1082,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1076,6 +1092,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1085,6 +1102,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1099,6 +1117,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1108,6 +1127,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1117,6 +1137,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1147,6 +1168,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1159,6 +1181,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1169,6 +1192,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1179,6 +1203,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1189,6 +1214,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1199,6 +1225,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1208,6 +1235,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1217,6 +1245,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1226,6 +1255,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1237,6 +1267,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1271,6 +1302,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1296,6 +1328,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1305,6 +1338,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1315,6 +1349,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1326,6 +1361,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1335,6 +1371,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1344,6 +1381,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1353,6 +1391,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1362,6 +1401,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
         If Val(Version) < "18.032" Then
@@ -1371,6 +1411,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1380,6 +1421,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1391,6 +1433,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1400,6 +1443,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1409,6 +1453,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
         If Val(Version) < "18.037" Then
@@ -1417,6 +1462,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
         If Val(Version) < "18.038" Then
@@ -1425,6 +1471,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1436,6 +1483,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1445,6 +1493,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1454,6 +1503,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1463,6 +1513,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1472,6 +1523,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
         If Val(Version) < "18.044" Then
@@ -1480,6 +1532,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1489,6 +1542,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1498,6 +1552,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1507,6 +1562,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1516,6 +1572,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1527,6 +1584,7 @@ Partial Module ModFunction
 
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1536,6 +1594,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1545,6 +1604,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1554,6 +1614,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1563,6 +1624,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1572,6 +1634,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1581,6 +1644,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1590,6 +1654,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1602,6 +1667,7 @@ Partial Module ModFunction
                 UpdateVersionOnServer()
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1611,6 +1677,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1622,6 +1689,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1631,6 +1699,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1650,6 +1719,7 @@ Partial Module ModFunction
                 getSQLResult("Update tblControl set Ver='" & Version & "'", False)
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
@@ -1664,6 +1734,7 @@ Partial Module ModFunction
                 UpdateVersionOnServer()
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
