@@ -217,23 +217,23 @@ Partial Module ModFunction
             paysubrupe1 = Val(si)
         End If
         If paysubrupe1 = 100 Then
-            InWords = "RS.ONE HUNDRED ONLY"
+            InWords = "RS." & subrupe & "ONE HUNDRED ONLY"
         ElseIf paysubrupe1 = 200 Then
-            InWords = "RS. TWO HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "TWO HUNDRED ONLY"
         ElseIf paysubrupe1 = 300 Then
-            InWords = "RS. THREE HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "THREE HUNDRED ONLY"
         ElseIf paysubrupe1 = 400 Then
-            InWords = "RS. FOUR HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "FOUR HUNDRED ONLY"
         ElseIf paysubrupe1 = 500 Then
-            InWords = "RS. FIVE HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "FIVE HUNDRED ONLY"
         ElseIf paysubrupe1 = 600 Then
-            InWords = "RS. SIX HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "SIX HUNDRED ONLY"
         ElseIf paysubrupe1 = 700 Then
-            InWords = "RS. SEVEN HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "SEVEN HUNDRED ONLY"
         ElseIf paysubrupe1 = 800 Then
-            InWords = "RS. EIGHT HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "EIGHT HUNDRED ONLY"
         ElseIf paysubrupe1 = 900 Then
-            InWords = "RS. NINE HUNDRED ONLY"
+            InWords = "RS. " & subrupe & "NINE HUNDRED ONLY"
         Else
             InWords = subrupe & NUMBERTOWORD(paysubrupe1) & " RUPEES ONLY."
         End If

@@ -353,6 +353,7 @@ Partial Public Class frmRoomBooking1
 
     Private Sub PrintBooking()
         Try
+            Dim cryRpt As New CryRoomBooking001
             Dim report As New frmReport
             Dim reportdaCompany, reportdaBookingDetails As OleDbDataAdapter
             Dim reportCompanyDs As DataSet
@@ -372,8 +373,11 @@ Partial Public Class frmRoomBooking1
             reportdaCompany.Fill(reportCompanyDs, "QryCompany")
             reportdaCompany.Dispose()
             reportCompanyDs.Dispose()
+            cryRpt.Database.Tables(0).SetDataSource(reportCompanyDs)
+            report.CRV1.ReportSource = cryRpt
             report.CRV1.RefreshReport()
-            dtpDated.Text = Today
+            ' Mono's picker parses Text only in its own format, so the date goes in as a value.
+            dtpDated.Value = Today
             getSQLResult(("Update tblRoomBooking set CheckOut='Y',Dated='" & dtpDated.Text & "' where BNo=" & Val(txtBookingNo.Text) & ""), False)
             getSQLResult(("Update tblBookingDetails set CheckOut='Y',Dated='" & dtpDated.Text & "' where BNo=" & Val(txtBookingNo.Text) & ""), False)
 

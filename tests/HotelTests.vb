@@ -145,8 +145,15 @@ Namespace PATH.Tests
                      Assert.Equal("Save successfully.", f.lblMsg.Text)
                      Click(f, "CmdUpdate_Click")
                      f.txtPurpose.Text = "Business"
+                     ' Moved to room 103 for 48 hours.
+                     f.CboRoomNo.Text = "103"
+                     Click(f, "CboRoomNo_SelectedIndexChanged")
+                     f.txtStayHrs.Text = "48"
+                     Press(f, "txtBHrs_KeyDown", Keys.Enter)
                      Click(f, "cmdSave_Click")
                      Assert.Equal("Update successfully.", f.lblMsg.Text)
+                     Assert.Equal({CObj("48|" & f.dtpDeparture.Value.ToString("yyyy-MM-dd HH:mm:ss"))}, Query(company, "select StayHrs || '|' || Departure from tblRoomBooking where BookingNo=2"))
+                     Assert.Equal({CObj("Ready"), "CheckIn", "CheckIn"}, Column("tblRoomMaster", "Status"))
                      f.txtTo.Text = "Delhi"
                      Click(f, "cmdUpdateAc_Click")
                      PickPicture(f, f.OpenFileDialog1, "cmdIDProff_Click")
@@ -157,7 +164,7 @@ Namespace PATH.Tests
                      Click(f, "cmdCheckOut_Click")
                  End Sub)
             Assert.Equal({CObj("CheckIn"), "CheckOut"}, Column("tblRoomBooking", "Status"))
-            Assert.Equal({CObj("CheckOut"), "CheckIn", "CheckOut"}, Column("tblRoomMaster", "Status"))
+            Assert.Equal({CObj("Ready"), "CheckIn", "CheckOut"}, Column("tblRoomMaster", "Status"))
             Assert.Equal(1, Query(company, "select count(*) from tblRoomBooking where IDPhoto is not null")(0))
             Assert.Contains("Ravi Sharma", IO.File.ReadAllText(report))
             OnUi(Sub()
@@ -165,8 +172,23 @@ Namespace PATH.Tests
                      Click(f, "CmdDelete_Click")
                  End Sub)
             Assert.Equal({CObj(1L)}, Column("tblRoomBooking", "BookingNo"))
-            Assert.Equal({CObj("Ready"), "CheckIn", "CheckOut"}, Column("tblRoomMaster", "Status"))
+            Assert.Equal({CObj("Ready"), "CheckIn", "Ready"}, Column("tblRoomMaster", "Status"))
             Assert.Equal({"Update successfully.", "Id Proff Image Insert successfully.", "Do you want to delete the record ?"}, Messages)
+        End Sub
+
+        <Fact>
+        Public Sub PrintBookingHandsTheBookingToItsReport()
+            AddRooms()
+            Exec(company, "update tblRoomBooking set BNo=BookingNo")
+            OnUi(Sub()
+                     Dim f = Open(Of frmRoomBooking1)(My.Forms.MDIForm.mnuRoomBooking)
+                     f.txtSearch.Text = "1"
+                     Press(f, "txtSearchInvNo_KeyDown", Keys.Enter)
+                     CallPrivate(f, "PrintBooking")
+                     Dim printed = CType(Application.OpenForms.OfType(Of frmReport)().Last().CRV1.ReportSource, CryRoomBooking001).Data
+                     Assert.Equal("Ravi Sharma", printed.Tables("QryBookingMaster").Rows(0)("GuestName"))
+                 End Sub)
+            Assert.Equal({CObj("Y")}, Column("tblRoomBooking", "CheckOut"))
         End Sub
 
         <Fact>
@@ -216,6 +238,7 @@ Namespace PATH.Tests
         <Theory>
         <InlineData(1000, 3, 10, 500, "324.00", "162.00", "2524.00", "TWO THOUSAND FIVE HUNDRED TWENTY FOUR RUPEES ONLY.")>
         <InlineData(1250.5, 2, 0, 0, "300.12", "150.06", "2801.12", "TWO THOUSAND EIGHT HUNDRED ONE RUPEES ONLY.")>
+        <InlineData(178750, 1, 0, 100, "21450.00", "10725.00", "200100.00", "RS.TWO LAC ONE HUNDRED ONLY")>
         Public Sub BookingTotalsChargesForEveryDaySplitsTheGstAndWritesTheAmountInWords(ByVal charges As Decimal, ByVal days As Integer, ByVal disc As Integer, ByVal advance As Integer, ByVal gst As String, ByVal half As String, ByVal net As String, ByVal words As String)
             Exec(company, "insert into tblRoomMaster(Id,Groupp,Category,RoomNo,RoomCharges,GST) values (1,'Room','Deluxe','101',?,12)", charges)
             OnUi(Sub()
